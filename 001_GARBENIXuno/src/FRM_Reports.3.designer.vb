@@ -1,0 +1,53 @@
+Partial Class FRM_Reports
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonString2_8 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_7 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_6 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_5 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString2_1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_8 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_7 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_6 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_5 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonString1_1 As System.Windows.Forms.Button
+    Friend WithEvents LabelInverter3 As System.Windows.Forms.Label
+    Friend WithEvents LabelInverter2 As System.Windows.Forms.Label
+    Friend WithEvents LabelInverter1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_UnoLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Buttons2 As System.Windows.Forms.Panel
+    Friend WithEvents Button_Smarthome As System.Windows.Forms.Button
+    Friend WithEvents Button_ButtonsLeft As System.Windows.Forms.Button
+    Friend WithEvents Button_ButtonsRight As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_SmartHome As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Smarthomedevice As System.Windows.Forms.Label
+    Friend WithEvents ButtonDevicePlus As System.Windows.Forms.Button
+    Friend WithEvents ButtonDeviceMinus As System.Windows.Forms.Button
+    Friend WithEvents ButtonYear As System.Windows.Forms.Button
+    Friend WithEvents Panel_Berechne As System.Windows.Forms.Panel
+    Friend WithEvents Label_Berechne As System.Windows.Forms.Label
+    Friend WithEvents Label_BerechneSub As System.Windows.Forms.Label
+    Friend WithEvents Button_Preis As System.Windows.Forms.Button
+    Friend WithEvents Panel_Preis As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenErsparnisValue As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenErsparnis As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenTatsaechlicheValue As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenOhnePVValue As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenVerbrauchValue As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenTatsaechliche As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenOhnePV As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenVerbrauch As System.Windows.Forms.Label
+    Friend WithEvents Label_KostenTitel As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_PreisSettingsEinspeisung As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_PreisSettingsBezug As System.Windows.Forms.PictureBox
+End Class

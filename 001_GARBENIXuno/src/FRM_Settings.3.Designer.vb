@@ -1,0 +1,4 @@
+Partial Class FRM_Settings
+    Inherits System.Windows.Forms.Form
+
+End Class

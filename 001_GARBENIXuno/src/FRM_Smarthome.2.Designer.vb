@@ -1,0 +1,50 @@
+Partial Class FRM_Smarthome
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_Titel As Label
+    Friend WithEvents PictureBox_Back As PictureBox
+    Friend WithEvents Panel_Back As Panel
+    Friend WithEvents ButtonSH1 As Button
+    Friend WithEvents ButtonSH2 As Button
+    Friend WithEvents ButtonSH3 As Button
+    Friend WithEvents ButtonSH4 As Button
+    Friend WithEvents ButtonSH5 As Button
+    Friend WithEvents ButtonSH6 As Button
+    Friend WithEvents ButtonSH7 As Button
+    Friend WithEvents ButtonRechts As Button
+    Friend WithEvents ButtonLinks As Button
+    Friend WithEvents Timer_Smarthome As Timer
+    Friend WithEvents Label_Page As Label
+    Friend WithEvents ContextMenuStripEditButton As ContextMenuStrip
+    Friend WithEvents EditButtonToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WebBrowser1 As WebBrowser
+    Friend WithEvents Panel_Editbuttons As Panel
+    Friend WithEvents TextboxBTN_IPHTTP As TextBox
+    Friend WithEvents Label_IP As Label
+    Friend WithEvents Label_EditTitle As Label
+    Friend WithEvents ButtonSave As Button
+    Friend WithEvents TextboxBTN_Name As TextBox
+    Friend WithEvents LabelWebserverName As Label
+    Friend WithEvents CheckBox_activate As CheckBox
+    Friend WithEvents LabelShellyChannel As Label
+    Friend WithEvents ComboBoxDEVCHANNEL As ComboBox
+    Friend WithEvents LabelDevType As Label
+    Friend WithEvents ComboBoxDEVTYPE As ComboBox
+    Friend WithEvents CheckBox_ShowSMBig As CheckBox
+    Friend WithEvents CheckBox_ShowTempBig As CheckBox
+    Friend WithEvents CheckBox_ShowSM As CheckBox
+    Friend WithEvents CheckBox_ShowTemp As CheckBox
+    Friend WithEvents TextboxBTN_SmallText As TextBox
+    Friend WithEvents LabelSmallText As Label
+    Friend WithEvents TextboxBTN_BIGText As TextBox
+    Friend WithEvents LabelLargeText As Label
+    Friend WithEvents LabelButtonIcon As Label
+    Friend WithEvents ComboBoxDEVICON As ComboBox
+    Friend WithEvents ButtonTestAndSave As Button
+    Friend WithEvents LabelWebserverTemp As Label
+    Friend WithEvents ComboBox_WebserverID As ComboBox
+    Friend WithEvents LabelButtonColor As Label
+    Friend WithEvents ComboBoxBTNColor As ComboBox
+    Friend WithEvents CheckBox_Switchingvorbidden As CheckBox
+    Friend WithEvents LabelPreview As Label
+End Class

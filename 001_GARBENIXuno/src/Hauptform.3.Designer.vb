@@ -1,0 +1,4 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+End Class

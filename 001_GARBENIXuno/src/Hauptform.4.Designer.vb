@@ -1,0 +1,5 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+
+End Class
