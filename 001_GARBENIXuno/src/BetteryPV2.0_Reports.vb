@@ -166,7 +166,7 @@ Partial Public Class FRM_Reports
                 ' The segment runs from minute n at x to minute n+1 one pixel to the right. It is
                 ' drawn only when one end is above 0 px, so minutes without output leave no line
                 ' on the baseline. y counts up from BalkenHoehe because screen y grows downward.
-                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(Round2Pencil(PenEingang, Color.Yellow), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
+                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenEingang, Color.Yellow), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
 
                 'Voltwerte
                 PixelLinks = CInt(aktuell_angezeigt / Multiplikator) - Startwert
@@ -513,7 +513,7 @@ Partial Public Class FRM_Reports
                 Minutenwert += 0.00000001
                 PuffferLinks = Umrechnung * Minutenwert
 
-                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(Round2Pencil(PenDC, Color.DeepSkyBlue), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
+                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenDC, Color.DeepSkyBlue), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
 
                 Minutenwert = 100 / Maximum * LoggingDatenAnsicht(aktuell_angezeigt).FroniusSelfConsumption
                 Minutenwert += 0.00000001
@@ -524,7 +524,7 @@ Partial Public Class FRM_Reports
                 Minutenwert += 0.00000001
                 PuffferLinks = Umrechnung * Minutenwert
 
-                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(Round2Pencil(PenDC, Color.Yellow), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
+                If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenDC, Color.Yellow), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
             Next
 
             Dim ZeilenCounter As Integer = 15

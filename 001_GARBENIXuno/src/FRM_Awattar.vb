@@ -496,7 +496,7 @@ Public Class FRM_Awattar
   ''' <summary>
   ''' Changes the pen passed in and returns that same object; no new pen is created.
   ''' </summary>
-  Public Function Round2Pencil(DerPen As Pen, DieFarbe As Color) As Pen
+  Public Shared Function Round2Pencil(DerPen As Pen, DieFarbe As Color) As Pen
     DerPen.Color = DieFarbe
     DerPen.Width = 2
     DerPen.StartCap = Drawing2D.LineCap.Round

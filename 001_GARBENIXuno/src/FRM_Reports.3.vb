@@ -128,7 +128,7 @@ Partial Public Class FRM_Reports
                     ' Segments with both ends on the baseline are skipped, so stretches of zero
                     ' leave no line.
                     If DiagramWert > 0 Or DiagramY > 0 Then
-                        G.DrawLine(Round2Pencil(PenOrange2, Color.DeepSkyBlue), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
+                        G.DrawLine(FRM_Awattar.Round2Pencil(PenOrange2, Color.DeepSkyBlue), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
                     End If
 
                     'Temp
@@ -139,7 +139,7 @@ Partial Public Class FRM_Reports
                     DiagrammAchse += 0.00000001
                     DiagramY = DiagrammQu * DiagrammAchse
                     If DiagramWert > 0 Or DiagramY > 0 Then
-                        G.DrawLine(Round2Pencil(PenOrange2, Color.Orange), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
+                        G.DrawLine(FRM_Awattar.Round2Pencil(PenOrange2, Color.Orange), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
                     End If
 
                     'Temp1
@@ -153,12 +153,12 @@ Partial Public Class FRM_Reports
                     ' pixel so the Temp1 segment still passes the test below.
                     If DiagramWert = 0 And DiagramTempMin < 0 Then DiagramWert = 1
                     If DiagramWert > 0 Or DiagramY > 0 Then
-                        G.DrawLine(Round2Pencil(PenOrange2, Color.YellowGreen), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
+                        G.DrawLine(FRM_Awattar.Round2Pencil(PenOrange2, Color.YellowGreen), DiagramStartTag + DiagramOffset, DiagrammHeightPixel - DiagramWert, DiagramStartTag + DiagramOffset + 1, DiagrammHeightPixel - DiagramY)
                     End If
 
                     ' Minutes with the plug switched on get a white tick on the zero line.
                     If SPLoggingDatenAnsicht(n).Eingeschaltet(row) Then
-                        G.DrawLine(Round2Pencil(PenOrange2, Color.White), DiagramStartTag + DiagramOffset, PanelControl.Height - 28, DiagramStartTag + DiagramOffset + 1, PanelControl.Height - 28)
+                        G.DrawLine(FRM_Awattar.Round2Pencil(PenOrange2, Color.White), DiagramStartTag + DiagramOffset, PanelControl.Height - 28, DiagramStartTag + DiagramOffset + 1, PanelControl.Height - 28)
                     End If
 
                 Next
@@ -390,5 +390,13 @@ Partial Public Class FRM_Reports
         TouchBeep()
         Panel_Preis.Visible = False
     End Sub
+
+    Public Sub ErstelleReport()
+        Throw New NotImplementedException("FRM_Reports")
+    End Sub
+
+    Public Function Round1Pencil(DerPen As Pen, DieFarbe As Color) As Pen
+        Throw New NotImplementedException("FRM_Reports")
+    End Function
 
 End Class

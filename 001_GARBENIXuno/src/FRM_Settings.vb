@@ -253,4 +253,16 @@ Partial Public Class FRM_Settings
     End Sub
 
 
+    Public Sub SetSprache()
+        Throw New NotImplementedException("FRM_Settings")
+    End Sub
+
+    Public Sub SpeichereDatenAusForm()
+        Throw New NotImplementedException("FRM_Settings")
+    End Sub
+
+    Public Sub AnzeigeAbhaengigVonDatenquelle()
+        Throw New NotImplementedException("FRM_Settings")
+    End Sub
+
 End Class

@@ -75,4 +75,16 @@ Partial Public Class FRM_Smarthome
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Public Sub ShowDaikinDisplay(Antwort As String)
+        Throw New NotImplementedException("FRM_Smarthome")
+    End Sub
+
+    Public Sub Timer_Smarthome_Tick(sender As Object, e As EventArgs) Handles Timer_Smarthome.Tick
+        Throw New NotImplementedException("FRM_Smarthome")
+    End Sub
+
+    Public Sub ZeigeSmartHomeButtonForEdit(Index As Integer)
+        Throw New NotImplementedException("FRM_Smarthome")
+    End Sub
 End Class

@@ -401,4 +401,56 @@ Partial Public Class Hauptform
 
     End Sub
 
+    Public Sub ShowButton_DCPower()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_BATT()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_Hauslast()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_Grid()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_Today()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_Today2()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowButton_GOE()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ZeigeMitteRechts()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub ShowWifiEmpfang()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub StarteKiosk()
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub FarbVerlauf(Knopf As Button, e As PaintEventArgs)
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Public Sub FarbVerlaufPanel(Flaeche As Panel, e As PaintEventArgs)
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
+    Private Sub Timer_Aktualisierung_Tick(sender As Object, e As EventArgs) Handles Timer_Aktualisierung.Tick
+        Throw New NotImplementedException("Hauptform")
+    End Sub
+
 End Class

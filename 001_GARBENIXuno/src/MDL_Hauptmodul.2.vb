@@ -448,4 +448,12 @@ Partial Module MDL_Hauptmodul
     End Sub
 
 
+    Public Function GetHDDSerialNumber() As String
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Function
+
+    Public Function EncryptionShiftReverse(Eingabe As String) As String
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Function
+
 End Module

@@ -471,4 +471,8 @@ Partial Module MDL_Hauptmodul
         End Select
     End Function
 
+    Public Sub LoadConfig()
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Sub
+
 End Module

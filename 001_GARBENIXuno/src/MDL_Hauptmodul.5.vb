@@ -8,10 +8,6 @@ Partial Module MDL_Hauptmodul
 
 
 
-    <DllImport("dwmapi.dll")>
-    Public Function DwmGetWindowAttribute(hwnd As IntPtr, dwAttribute As DWMWINDOWATTRIBUTE, <Out> ByRef pvAttribute As RECT, cbAttribute As UInteger) As UInteger
-    End Function
-
     Public Sub Screenshot(meForm As Form)
         Warte(0.5)
 
@@ -589,6 +585,18 @@ Partial Module MDL_Hauptmodul
         ' previous data while it runs.
         BOPVAPPDATA = ""
         BOPVAPPDATA = UploadAppData()
+    End Sub
+
+    Public Sub TouchBeep()
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Sub
+
+    Public Sub BGW_Beep_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGW_Beep.DoWork
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Sub
+
+    Public Sub MsgboxOwn(Text As String, Titel As String, ButtonText As String, Bild As Image, NichtModal As Boolean)
+        Throw New NotImplementedException("MDL_Hauptmodul")
     End Sub
 
 End Module

@@ -620,4 +620,16 @@ Partial Module MDL_Hauptmodul
     End Sub
 
 #End Region
+    Public Function UploadAppData() As String
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Function
+
+    Public Sub DeviceListWorkers_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Sub
+
+    Public Sub DeviceListWorkers_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        Throw New NotImplementedException("MDL_Hauptmodul")
+    End Sub
+
 End Module

@@ -78,8 +78,8 @@ Module MDL_MAC
                     Dim HostMac As New PhysicalAddress(ARPTable(i).bPhysAddr)
                     ' Only slots 1 to 255 are checked, and the first matching IP wins.
                     For k As Integer = 1 To 255
-                        If IPDeviceList.Item(k).IP = HostIP.ToString Then
-                            IPDeviceList.Item(k).MAC = MACtoString(HostMac)
+                        If IPDeviceList(k).IP = HostIP.ToString Then
+                            IPDeviceList(k).MAC = MACtoString(HostMac)
                             Exit For
                         End If
                     Next

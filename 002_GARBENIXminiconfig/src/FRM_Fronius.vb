@@ -148,7 +148,7 @@ Public Class FRM_Fronius
         Label_SocWert3.Text = TrackBar_SOC3.Value.ToString & " %"
     End Sub
 
-    Private Sub TrackBar_PGRID1_Scroll(sender As Object, e As EventArgs) Handles TrackBar_PGRID1.Scroll, TrackBar_PGRID2.Scroll, TrackBar_PGRID2.Scroll
+    Private Sub TrackBar_PGRID1_Scroll(sender As Object, e As EventArgs) Handles TrackBar_PGRID1.Scroll, TrackBar_PGRID2.Scroll, TrackBar_PGRID3.Scroll
         Label_Grid1.Text = TrackBar_PGRID1.Value.ToString & " W"
         Label_Grid2.Text = TrackBar_PGRID2.Value.ToString & " W"
         Label_Grid3.Text = TrackBar_PGRID3.Value.ToString & " W"

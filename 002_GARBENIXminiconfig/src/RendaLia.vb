@@ -247,17 +247,18 @@ Public Class RendaLia
     ''' Run a GET REST call and return JSON as string. Can return an error ("500") or any other error as that response is specific to my HA/mini.IO event handlers
     ''' </summary>
     ''' <param name="sRemoteURL">URL</param>
+    ''' <param name="iTimeout">Timeout in milliseconds</param>
     ''' <returns>String</returns>
     ''' <remarks></remarks>
-    Public Shared Function BODownloadGETJSON(ByVal sRemoteURL As String) As String
+    Public Shared Function BODownloadGETJSON(ByVal sRemoteURL As String, Optional ByVal iTimeout As Integer = 4000) As String
         '- Configure security protocol to TLS1.2 for latest security standards
         System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
         '- Needs to be big buts split, so I made it 1k (What values do you remember from 1999?) differently
         Try
             '- Call HTR and get response
             Dim hCall As System.Net.HttpWebRequest = System.Net.WebRequest.Create(sRemoteURL)
-            hCall.Timeout = 4000
-            hCall.ReadWriteTimeout = 4000
+            hCall.Timeout = iTimeout
+            hCall.ReadWriteTimeout = iTimeout
             Dim hResponse As System.Net.WebResponse = hCall.GetResponse()
             Dim hStream As Stream = hResponse.GetResponseStream
             Dim aBytes As [Byte]() : ReDim aBytes(1000)

@@ -1,0 +1,28 @@
+''' <summary>
+''' Gives each test class a fresh working folder laid as the program's C: drive by
+''' stubs/cdrive.sh, and makes it the current folder.
+''' </summary>
+Public Module CDrive
+    Public ReadOnly RepoRoot As String = FindeRepo()
+
+    Private Function FindeRepo() As String
+        Dim d = IO.Path.GetDirectoryName(GetType(CDrive).Assembly.Location)
+        Do Until IO.File.Exists(IO.Path.Combine(d, "stubs", "cdrive.sh"))
+            d = IO.Path.GetDirectoryName(d)
+        Loop
+        Return d
+    End Function
+
+    Public Function Neu() As String
+        Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "garbenix-test-" & Guid.NewGuid().ToString("N"))
+        Dim p = Process.Start(New ProcessStartInfo("bash", """" & IO.Path.Combine(RepoRoot, "stubs", "cdrive.sh") & """ """ & d & """") With {.UseShellExecute = False})
+        p.WaitForExit()
+        Environment.CurrentDirectory = d
+        Return d
+    End Function
+
+    ''' <summary>The path of a file in c:/BOPVuno of the current working folder.</summary>
+    Public Function Datei(name As String) As String
+        Return IO.Path.Combine(Environment.CurrentDirectory, "c:", "BOPVuno", name)
+    End Function
+End Module
