@@ -448,12 +448,36 @@ Partial Module MDL_Hauptmodul
     End Sub
 
 
+    ''' <summary>
+    ''' Hardware ID of this machine: the serial number of the first disk (WMI); where WMI has no
+    ''' answer, the machine id of the system.
+    ''' </summary>
     Public Function GetHDDSerialNumber() As String
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        Try
+            For Each Platte As Management.ManagementObject In New Management.ManagementObjectSearcher("SELECT SerialNumber FROM Win32_PhysicalMedia").Get()
+                If Platte("SerialNumber") IsNot Nothing AndAlso Platte("SerialNumber").ToString.Trim <> "" Then Return Platte("SerialNumber").ToString.Trim
+            Next
+        Catch
+        End Try
+        If File.Exists("/etc/machine-id") Then Return File.ReadAllText("/etc/machine-id").Trim.Substring(0, 16).ToUpper
+        Return Environment.MachineName.ToUpper
     End Function
 
+    ''' <summary>
+    ''' Licence code of a hardware ID: the ID reversed, digits shifted by 7 and letters by 11.
+    ''' </summary>
     Public Function EncryptionShiftReverse(Eingabe As String) As String
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        Dim Ergebnis As String = ""
+        For Each Zeichen As Char In StrReverse(Eingabe).ToUpper
+            If Zeichen >= "0"c And Zeichen <= "9"c Then
+                Ergebnis &= ChrW(48 + (AscW(Zeichen) - 48 + 7) Mod 10)
+            ElseIf Zeichen >= "A"c And Zeichen <= "Z"c Then
+                Ergebnis &= ChrW(65 + (AscW(Zeichen) - 65 + 11) Mod 26)
+            Else
+                Ergebnis &= Zeichen
+            End If
+        Next
+        Return Ergebnis
     End Function
 
 End Module

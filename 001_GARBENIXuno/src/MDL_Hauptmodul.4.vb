@@ -471,8 +471,40 @@ Partial Module MDL_Hauptmodul
         End Select
     End Function
 
+    ''' <summary>
+    ''' Reads c:/BOPVuno/uno_config.txt (KEY=value lines, as ErstelleNeueConfigDatei writes them)
+    ''' into the settings. Lines starting with // are off; unknown keys and bad values are skipped.
+    ''' </summary>
     Public Sub LoadConfig()
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        Dim pfad As String = "c:/BOPVuno/uno_config.txt"
+        If Not File.Exists(pfad) Then Exit Sub
+        Dim Einstellung As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+            {"AppPassword", "APPPassword"}, {"ModbusPort", "ModbusPort"}, {"LCDBrightness", "MaxLCDBrightness"},
+            {"LCDDarkness", "MaxLCDDARKNESS"}, {"SHOWREPORTVALUES", "ShowReportValues"}, {"NOBEEP", "NOBEEP"},
+            {"SCREENSHOTEMAIL", "ScreenShotEmail"}, {"SMOOTHLOGS", "LogsGlaetten"},
+            {"DISABLESUREPLUSSOUTSIDETIMES", "DISABLESUREPLUSSOUTSIDETIMES"}, {"SHTITLE1", "SHTITLE1"},
+            {"SHTITLE2", "SHTITLE2"}, {"SHTITLE3", "SHTITLE3"}, {"SHTITLE4", "SHTITLE4"}, {"SHTITLE5", "SHTITLE5"},
+            {"TIBBERTOKEN", "TibberToken"}, {"DISABLEUPDATE", "DisableUpdate"},
+            {"SHOWBALCONYFROMWATT", "SHOWBALCONYFROMWATT"}, {"FRONIUSLOAD", "FRONIUSLOAD"}, {"SHOWTEMPONSCREEN", "ShowTempOnScreen"}}
+        For Each Zeile As String In File.ReadAllLines(pfad)
+            Zeile = Zeile.Trim
+            If Zeile.StartsWith("//") Or Not Zeile.Contains("=") Then Continue For
+            Dim Schluessel As String = Zeile.Substring(0, Zeile.IndexOf("=")).Trim
+            Dim Wert As String = Zeile.Substring(Zeile.IndexOf("=") + 1).Trim
+            Try
+                If Schluessel.ToUpper = "USEKIOSK" Then
+                    UseKiosk = CInt(Wert)
+                ElseIf Einstellung.ContainsKey(Schluessel) Then
+                    Dim Typ As Type = My.Settings.Properties(Einstellung(Schluessel)).PropertyType
+                    If Typ Is GetType(Boolean) Then
+                        My.Settings(Einstellung(Schluessel)) = (Wert = "1" Or Wert.ToLower = "true")
+                    Else
+                        My.Settings(Einstellung(Schluessel)) = Convert.ChangeType(Wert, Typ, Globalization.CultureInfo.InvariantCulture)
+                    End If
+                End If
+            Catch
+            End Try
+        Next
     End Sub
 
 End Module

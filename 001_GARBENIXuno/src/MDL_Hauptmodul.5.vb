@@ -587,16 +587,35 @@ Partial Module MDL_Hauptmodul
         BOPVAPPDATA = UploadAppData()
     End Sub
 
+    ''' <summary>
+    ''' Short click sound of the touch buttons. The beep runs on BGW_Beep, because Beep blocks for
+    ''' its duration; a touch while it still sounds stays silent.
+    ''' </summary>
     Public Sub TouchBeep()
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        If My.Settings.NOBEEP Then Exit Sub
+        If BGW_Beep.IsBusy = False Then BGW_Beep.RunWorkerAsync()
     End Sub
 
     Public Sub BGW_Beep_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGW_Beep.DoWork
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        Beep(2000, 30)
     End Sub
 
+    ''' <summary>
+    ''' Shows a message in FRM_Message. NichtModal = True shows it without waiting; the caller
+    ''' then closes it itself (Warte, FRM_Message.Close). False waits until the button is pressed.
+    ''' </summary>
     Public Sub MsgboxOwn(Text As String, Titel As String, ButtonText As String, Bild As Image, NichtModal As Boolean)
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        If FRM_Message.Visible Then FRM_Message.Close()
+        FRM_Message.Label_Title.Text = Titel
+        FRM_Message.Label_Message.Text = Text
+        FRM_Message.ButtonOK.Text = ButtonText
+        FRM_Message.PictureBox_Icon.Image = Bild
+        If NichtModal Then
+            FRM_Message.Show()
+            Application.DoEvents()
+        Else
+            FRM_Message.ShowDialog()
+        End If
     End Sub
 
 End Module
