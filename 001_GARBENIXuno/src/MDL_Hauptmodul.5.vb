@@ -288,7 +288,7 @@ Partial Module MDL_Hauptmodul
         ' reads.
         Dim PauseZwischenIDAbfragen As Integer = UniversalInverterModbus(M_InverterNumber).PauseZwischenIDAbfragen
 
-        MBUSConnect("")
+        MBUSConnect(M_IPAddress)
         ModbusProgressInProzent = 20
         ' Success is recognised only by Global_MBUS_Errors being exactly "connected".
         If Global_MBUS_Errors <> "connected" Then
