@@ -109,7 +109,7 @@ Public Class WSMBTControl
     ' another transaction id (late replies to timed-out requests) are skipped.
     Private Function Transact(id As Byte, req As Byte(), ByRef pdu As Byte()) As Result
         SyncLock gate
-            If sock Is Nothing Then Return Fail(Result.ISCLOSED, "not connected")
+            If sock Is Nothing Then Return Fail(Result.ISCLOSED, "Connection is closed")
             tid = CUShort((tid + 1) And &HFFFF)
             Dim frame As New List(Of Byte) From {Hi(tid), Lo(tid), 0, 0, 0, CByte(req.Length + 1), id}
             frame.AddRange(req)
@@ -130,7 +130,7 @@ Public Class WSMBTControl
                 Loop
             Catch ex As SocketException
                 Close()
-                Return Fail(Result.ISCLOSED, ex.Message)
+                Return Fail(Result.ISCLOSED, "Connection is closed (" & ex.Message & ")")
             End Try
         End SyncLock
     End Function
