@@ -524,4 +524,106 @@ Partial Public Class FRM_Smarthome
     End Sub
 
 
+    Public Sub ZeigeSmartHomeButtonForEdit(Index As Integer)
+        With SmartHomeButtons(Index)
+            ' A slot is published to the web server when it has a name. The flag is set before the
+            ' name box, because choosing "-" empties it.
+            ComboBox_WebserverID.SelectedIndex = If(.Name <> "", 1, 0)
+            ComboBoxDEVTYPE.SelectedIndex = .DeviceType
+            ComboBoxDEVTYPE_SelectedIndexChanged(Nothing, Nothing)
+            TextboxBTN_IPHTTP.Text = .IP_HTTPURL
+            ComboBoxDEVCHANNEL.Text = .Kanal.ToString
+            TextboxBTN_BIGText.Text = .buttontext
+            If .DeviceType = 5 Then
+                TextboxBTN_SmallText.Text = .ReoLinkLogin
+                TextboxBTN_Name.Text = .ReoLinkPassword
+            Else
+                TextboxBTN_SmallText.Text = .buttonSubtext
+                TextboxBTN_Name.Text = .Name
+            End If
+            CheckBox_ShowTemp.Checked = .TemperaturAvailable
+            CheckBox_ShowTempBig.Checked = .TempperaturBig
+            CheckBox_ShowSM.Checked = .SmartmeterAvailable
+            CheckBox_ShowSMBig.Checked = .SmartmeterBig
+            CheckBox_activate.Checked = .aktiv
+            CheckBox_Switchingvorbidden.Checked = .SchaltenVerboten
+            ComboBoxDEVICON.Text = .Buttonicon
+            ComboBoxBTNColor.Text = .Buttonfarbe
+        End With
+        ShowSmartHomePreviewButton(Index)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the fields the device type uses. A ReoLink camera takes its login in the small text
+    ''' box and its password in the name box.
+    ''' </summary>
+    Private Sub ComboBoxDEVTYPE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxDEVTYPE.SelectedIndexChanged
+        SetSprache()
+        Label_EditTitle.Text = Label_EditTitle.Text.TrimEnd("1"c) & LastButtonTag
+        If ComboBoxDEVTYPE.SelectedIndex = 5 Then
+            LabelSmallText.Text = "ReoLink Login:"
+            LabelWebserverName.Text = "ReoLink Password:"
+        End If
+        LabelForURLButtonsOnly.Visible = ComboBoxDEVTYPE.SelectedIndex = 0
+        LabelWebserverTemp.Visible = ComboBoxDEVTYPE.SelectedIndex <> 5
+        ComboBox_WebserverID.Visible = ComboBoxDEVTYPE.SelectedIndex <> 5
+        ComboBoxDEVCHANNEL.Visible = {1, 5, 6}.Contains(ComboBoxDEVTYPE.SelectedIndex)
+        LabelShellyChannel.Visible = ComboBoxDEVCHANNEL.Visible
+        Button_ShellyTest.Visible = {1, 3, 6, 7}.Contains(ComboBoxDEVTYPE.SelectedIndex)
+        TextboxBTN_IPHTTP.Width = If(Button_ShellyTest.Visible, 390, 635)
+        Hauptform.RoundTextBoxen(TextboxBTN_IPHTTP)
+    End Sub
+
+    Private Sub ComboBox_WebserverID_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_WebserverID.SelectedIndexChanged
+        If ComboBox_WebserverID.SelectedIndex = 0 Then TextboxBTN_Name.Text = ""
+        If ComboBox_WebserverID.SelectedIndex = 1 And TextboxBTN_Name.Text = "" Then TextboxBTN_Name.Text = TextboxBTN_BIGText.Text
+    End Sub
+
+    Private Sub ComboBoxDEVICON_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxDEVICON.SelectedIndexChanged
+        ButtonPreview.Invalidate()
+    End Sub
+
+    Private Sub ComboBox_GotFocus(sender As Object, e As EventArgs) Handles ComboBoxBTNColor.GotFocus, ComboBoxDEVCHANNEL.GotFocus, ComboBoxDEVICON.GotFocus, ComboBoxDEVTYPE.GotFocus, ComboBox_WebserverID.GotFocus
+        DirectCast(sender, ComboBox).DroppedDown = True
+    End Sub
+
+    Private Sub Button_ShellyTest_Click(sender As Object, e As EventArgs) Handles Button_ShellyTest.Click
+        TouchBeep()
+        MsgboxOwn(BODownloadGETJSON("http://" & TextboxBTN_IPHTTP.Text & "/shelly", 4000), "Shelly Test", "OK", My.Resources.ShellyIcon_1_2_PM, False)
+    End Sub
+
+    ''' <summary>
+    ''' Copies the editor into the slot being edited, reads its device once, saves smarthome.dat
+    ''' and shows the result on the preview.
+    ''' </summary>
+    Private Sub ButtonTestAndSave_Click(sender As Object, e As EventArgs) Handles ButtonTestAndSave.Click
+        TouchBeep()
+        With SmartHomeButtons(LastButtonTag)
+            .DeviceType = ComboBoxDEVTYPE.SelectedIndex
+            .IP_HTTPURL = TextboxBTN_IPHTTP.Text
+            .Kanal = CInt(ComboBoxDEVCHANNEL.Text)
+            .buttontext = TextboxBTN_BIGText.Text
+            If .DeviceType = 5 Then
+                .ReoLinkLogin = TextboxBTN_SmallText.Text
+                .ReoLinkPassword = TextboxBTN_Name.Text
+            Else
+                .buttonSubtext = TextboxBTN_SmallText.Text
+                .Name = If(ComboBox_WebserverID.SelectedIndex = 1, TextboxBTN_Name.Text, "")
+            End If
+            .TemperaturAvailable = CheckBox_ShowTemp.Checked
+            .TempperaturBig = CheckBox_ShowTempBig.Checked
+            .SmartmeterAvailable = CheckBox_ShowSM.Checked
+            .SmartmeterBig = CheckBox_ShowSMBig.Checked
+            .aktiv = CheckBox_activate.Checked
+            .SchaltenVerboten = CheckBox_Switchingvorbidden.Checked
+            .Buttonicon = ComboBoxDEVICON.Text
+            .Buttonfarbe = ComboBoxBTNColor.Text
+            .ErrorCounter = 0
+        End With
+        LeseSmartHomeDatenAusSwitches(LastButtonTag)
+        SpeichereSmartHome()
+        ShowSmartHomePreviewButton(LastButtonTag)
+        ButtonPreview.Refresh()
+    End Sub
+
 End Class

@@ -9,6 +9,20 @@ Partial Public Class FRM_Smarthome
 
 
     '#### Mode #################################################################################
+    Private Sub Button_Mode_Auto_Click(sender As Object, e As EventArgs) Handles Button_Mode_Auto.Click, Button_Mode_Dehumity.Click
+
+        TouchBeep()
+
+        '----------------- Standard Coomand ausführen
+        My.Settings.dOperatingMode = If(sender Is Button_Mode_Auto, 0, 2)
+        Dim sReturn As String = RendaLia.BODaikinSet(My.Settings.dIP, My.Settings.dPower, My.Settings.dOperatingMode, My.Settings.dSwingMode, My.Settings.dFanSpeed, My.Settings.dTemperature)
+
+        '----------------- View Daikin Display
+        ShowDaikinDisplay(sReturn)
+
+    End Sub
+
+
     Private Sub Button_Mode_Cold_Click(sender As Object, e As EventArgs) Handles Button_Mode_Cold.Click
 
         ' The beep comes before the call, so the press is acknowledged while the handler waits for
@@ -194,5 +208,61 @@ Partial Public Class FRM_Smarthome
     End Sub
     '#### Flaps #################################################################################
 
+
+    '#### Temperature / On-Off #################################################################
+    Private Sub Button_Temp_Plus_Click(sender As Object, e As EventArgs) Handles Button_Temp_Plus.Click, Button_Temp_Minus.Click
+
+        TouchBeep()
+
+        '----------------- Standard Coomand ausführen
+        My.Settings.dTemperature += If(sender Is Button_Temp_Plus, 1, -1)
+        Dim sReturn As String = RendaLia.BODaikinSet(My.Settings.dIP, My.Settings.dPower, My.Settings.dOperatingMode, My.Settings.dSwingMode, My.Settings.dFanSpeed, My.Settings.dTemperature)
+
+        '----------------- View Daikin Display
+        ShowDaikinDisplay(sReturn)
+
+    End Sub
+
+
+    Private Sub Panel_IO_Click(sender As Object, e As EventArgs) Handles Panel_IO.Click, Label_IO.Click, PictureBox_IO.Click
+
+        TouchBeep()
+
+        '----------------- Standard Coomand ausführen
+        My.Settings.dPower = If(My.Settings.dPower = 0, 1, 0)
+        Dim sReturn As String = RendaLia.BODaikinSet(My.Settings.dIP, My.Settings.dPower, My.Settings.dOperatingMode, My.Settings.dSwingMode, My.Settings.dFanSpeed, My.Settings.dTemperature)
+
+        '----------------- View Daikin Display
+        ShowDaikinDisplay(sReturn)
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Reads the unit the tile opened (dIP) into the d* settings every 20 s while the panel is open.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Dim Innen, Aussen As Integer
+        Dim sReturn As String = RendaLia.BODaikinGetSensors(My.Settings.dIP, Innen, Aussen)
+        Label_TempInside.Text = Innen & "°C"
+        Label_TempOutside.Text = Aussen & "°C"
+        sReturn &= RendaLia.BODaikinGet(My.Settings.dIP, My.Settings.dPower, My.Settings.dOperatingMode, My.Settings.dSwingMode, My.Settings.dFanSpeed, My.Settings.dTemperature)
+        ShowDaikinDisplay(sReturn)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the unit's answer (empty when it took the command) and the d* state.
+    ''' </summary>
+    Public Sub ShowDaikinDisplay(Antwort As String)
+        TextBox_Display.Text = Antwort
+        Label_GradeEingestellt.Text = My.Settings.dTemperature & "°C"
+        Label_Mode.Text = Split("auto,auto,dehumidify,cooling,heating,,fan,auto", ",")(My.Settings.dOperatingMode)
+        PictureBox_IO.Image = If(My.Settings.dPower = 1, My.Resources.ac_blue_button, My.Resources.ac_blue_button_disabled)
+    End Sub
+
+    Private Sub PictureBoxBackDaikin_Click(sender As Object, e As EventArgs) Handles PictureBoxBackDaikin.Click, Label1_TitelDaikin.Click, Label_DaikinDeviceIP.Click, Panel1.Click
+        Timer1.Enabled = False
+        Panel_DaikinSim.Visible = False
+    End Sub
 
 End Class
