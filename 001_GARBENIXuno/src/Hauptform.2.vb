@@ -401,56 +401,201 @@ Partial Public Class Hauptform
 
     End Sub
 
+    ''' <summary>
+    ''' Each tile takes its title (Tag) and unit (Name) through RoundButton, which also rounds it at
+    ''' its current size, and its value as Text.
+    ''' </summary>
     Public Sub ShowButton_DCPower()
-        Throw New NotImplementedException("Hauptform")
+        If My.Settings.Language = 0 Then RoundButton(ButtonDC, "DC Power", "kW") Else RoundButton(ButtonDC, "DC Leistung", "kW")
+        ' With ShowRealHouseLoad the balcony plants count as DC power, as in the power bars.
+        If My.Settings.ShowRealHouseLoad Then ButtonDC.Text = FormatNumber(Inverter_DCPower + Balcony_DCPower, 3) Else ButtonDC.Text = FormatNumber(Inverter_DCPower, 3)
     End Sub
 
+    ''' <summary>
+    ''' ButtonVerhalten_BATT 0 shows the charging power (negative while discharging), 1 the state
+    ''' of charge.
+    ''' </summary>
     Public Sub ShowButton_BATT()
-        Throw New NotImplementedException("Hauptform")
+        If My.Settings.ButtonVerhalten_BATT = 0 Then
+            If My.Settings.Language = 0 Then
+                If Batterieladeleistung < 0 Then RoundButton(ButtonBatt, "From Battery", "kW") Else RoundButton(ButtonBatt, "To Battery", "kW")
+            Else
+                If Batterieladeleistung < 0 Then RoundButton(ButtonBatt, "Von Batterie", "kW") Else RoundButton(ButtonBatt, "In Batterie", "kW")
+            End If
+            ButtonBatt.Text = FormatNumber(Batterieladeleistung, 3)
+        Else
+            If My.Settings.Language = 0 Then RoundButton(ButtonBatt, "Battery", "%") Else RoundButton(ButtonBatt, "Batterie", "%")
+            ButtonBatt.Text = FormatNumber(Battery_SOC, 0)
+        End If
     End Sub
 
     Public Sub ShowButton_Hauslast()
-        Throw New NotImplementedException("Hauptform")
+        If My.Settings.Language = 0 Then RoundButton(ButtonHauslast, "Houseload", "kW") Else RoundButton(ButtonHauslast, "Hauslast", "kW")
+        If My.Settings.ShowRealHouseLoad Then ButtonHauslast.Text = FormatNumber(Inverter_Hauslast + Balcony_DCPower, 3) Else ButtonHauslast.Text = FormatNumber(Inverter_Hauslast, 3)
     End Sub
 
+    ''' <summary>
+    ''' Negative grid power is drawn from the grid (red), zero or more is fed in (green), as in the
+    ''' power bars; the value keeps its sign.
+    ''' </summary>
     Public Sub ShowButton_Grid()
-        Throw New NotImplementedException("Hauptform")
+        If Inverter_Grid < 0 Then
+            ButtonGrid.BackColor = Color.OrangeRed
+            If My.Settings.Language = 0 Then RoundButton(ButtonGrid, "From Grid", "kW") Else RoundButton(ButtonGrid, "Vom Netz", "kW")
+        Else
+            ButtonGrid.BackColor = Color.MediumSeaGreen
+            If My.Settings.Language = 0 Then RoundButton(ButtonGrid, "To Grid", "kW") Else RoundButton(ButtonGrid, "Ins Netz", "kW")
+        End If
+        ButtonGrid.Text = FormatNumber(Inverter_Grid, 3)
     End Sub
 
     Public Sub ShowButton_Today()
-        Throw New NotImplementedException("Hauptform")
+        ZeigeErtrag(ButtonToday, My.Settings.ButtonVerhalten_YIELDS)
     End Sub
 
     Public Sub ShowButton_Today2()
-        Throw New NotImplementedException("Hauptform")
+        ZeigeErtrag(ButtonToday2, My.Settings.ButtonVerhalten_YIELDS2)
     End Sub
 
+    ''' <summary>
+    ''' Modus 0 is today's yield, 1 the total yield, 2 its CO² equivalent (475 g per kWh, as in the
+    ''' kiosk).
+    ''' </summary>
+    Private Sub ZeigeErtrag(Kachel As Button, Modus As Integer)
+        Select Case Modus
+            Case 0
+                If My.Settings.Language = 0 Then RoundButton(Kachel, "Yield Today", "kWh") Else RoundButton(Kachel, "Ertrag Heute", "kWh")
+                Kachel.Text = FormatNumber(Yield_Today, 2)
+            Case 1
+                If My.Settings.Language = 0 Then RoundButton(Kachel, "Total yield", "MWh") Else RoundButton(Kachel, "Gesamtertrag", "MWh")
+                Kachel.Text = FormatNumber(Yield_Total / 1000, 2)
+            Case Else
+                If My.Settings.Language = 0 Then RoundButton(Kachel, "CO² equivalent", "t") Else RoundButton(Kachel, "CO² Equivalent", "t")
+                Kachel.Text = FormatNumber(Yield_Total / 1000 * 475 / 1000, 2)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The button takes the colour of the override's panel button (surplus blue, off gray, on
+    ''' green); the panel shows current, phases and charging power.
+    ''' </summary>
     Public Sub ShowButton_GOE()
-        Throw New NotImplementedException("Hauptform")
+        Select Case My.Settings.GOE_MANUAL_SWITCH_OVERRIDE
+            Case 0
+                ButtonGOE.BackColor = Color.DodgerBlue
+            Case 1
+                ButtonGOE.BackColor = Color.Gray
+            Case 2
+                ButtonGOE.BackColor = Color.MediumSeaGreen
+        End Select
+        RoundButton(ButtonGOE, "Wallbox", "kW")
+        ButtonGOE.Text = FormatNumber(GOE_DATAFROMGOE_CHARGINGPOWER, 1)
+        Label_GoeKilowatt.Text = FormatNumber(GOE_DATAFROMGOE_CHARGINGPOWER, 1) & " kW"
+        Label_Goe_Amps.Text = My.Settings.GOE_Ampere.ToString & " Ampere"
+        If My.Settings.GOE_Phases = 1 Then Label_Goe_Phases.Text = "1 Phase" Else Label_Goe_Phases.Text = "3 " & Label_Phases.Text
     End Sub
 
+    ''' <summary>
+    ''' InfosMitteRechts picks the view in the middle right: 0 flow graphic, 1 power bars, 2 surplus
+    ''' table. All three sit where the designer put the surplus table.
+    ''' </summary>
     Public Sub ZeigeMitteRechts()
-        Throw New NotImplementedException("Hauptform")
+        Panel_Grafik.Location = Panel_Sureplus.Location
+        Panel_Leistungsbalken.Location = Panel_Sureplus.Location
+        Panel_Grafik.Visible = (My.Settings.InfosMitteRechts = 0)
+        Panel_Leistungsbalken.Visible = (My.Settings.InfosMitteRechts = 1)
+        Panel_Sureplus.Visible = (My.Settings.InfosMitteRechts = 2)
+        If Panel_Grafik.Visible Then ZeigeFlussGrafik()
+        If Panel_Leistungsbalken.Visible Then ZeigeLeistungsbalken()
+        If Panel_Sureplus.Visible Then ZeigeSurePlusPanel()
     End Sub
 
+    ''' <summary>
+    ''' Link quality of the first wireless interface in /proc/net/wireless (0 to 70) as 0 to 3
+    ''' bars; without that file or interface, no signal.
+    ''' </summary>
     Public Sub ShowWifiEmpfang()
-        Throw New NotImplementedException("Hauptform")
+        Dim Qualitaet As Double = 0
+        If IO.File.Exists("/proc/net/wireless") Then
+            Dim Zeilen() As String = IO.File.ReadAllLines("/proc/net/wireless")
+            If Zeilen.Length > 2 Then Qualitaet = Val(Zeilen(2).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)(2))
+        End If
+        If Qualitaet > 46 Then
+            PictureBox_Wifi.Image = My.Resources.wifi3
+        ElseIf Qualitaet > 23 Then
+            PictureBox_Wifi.Image = My.Resources.wifi2
+        ElseIf Qualitaet > 0 Then
+            PictureBox_Wifi.Image = My.Resources.wifi1
+        Else
+            PictureBox_Wifi.Image = My.Resources.wifi0
+        End If
     End Sub
 
+    ''' <summary>
+    ''' With UseKiosk = 1 and a second screen, the kiosk fills the first screen that is not the
+    ''' primary one.
+    ''' </summary>
     Public Sub StarteKiosk()
-        Throw New NotImplementedException("Hauptform")
+        If UseKiosk = 1 And Screen.AllScreens.Count > 1 Then
+            For Each Bildschirm As Screen In Screen.AllScreens
+                If Bildschirm.Primary = False Then FRM_Kiosk.Bounds = Bildschirm.Bounds
+            Next
+            FRM_Kiosk.Show()
+        End If
     End Sub
 
+    ''' <summary>
+    ''' Vertical gradient from BackColor down to a darker shade, then Text in ForeColor: centred
+    ''' (_SF), or at the bottom (_SF1) when TextAlign is BottomCenter.
+    ''' </summary>
     Public Sub FarbVerlauf(Knopf As Button, e As PaintEventArgs)
-        Throw New NotImplementedException("Hauptform")
+        Dim Dunkel As Color = Color.FromArgb(CInt(Knopf.BackColor.R * 0.7), CInt(Knopf.BackColor.G * 0.7), CInt(Knopf.BackColor.B * 0.7))
+        e.Graphics.FillRectangle(New System.Drawing.Drawing2D.LinearGradientBrush(Knopf.ClientRectangle, Knopf.BackColor, Dunkel, Drawing2D.LinearGradientMode.Vertical), Knopf.ClientRectangle)
+        If Knopf.TextAlign = ContentAlignment.BottomCenter Then
+            e.Graphics.DrawString(Knopf.Text, Knopf.Font, New SolidBrush(Knopf.ForeColor), Knopf.ClientRectangle, _SF1)
+        Else
+            e.Graphics.DrawString(Knopf.Text, Knopf.Font, New SolidBrush(Knopf.ForeColor), Knopf.ClientRectangle, _SF)
+        End If
     End Sub
 
+    ''' <summary>
+    ''' Horizontal gradient from BackColor to a darker shade, for bars and lines; black stays black.
+    ''' </summary>
     Public Sub FarbVerlaufPanel(Flaeche As Panel, e As PaintEventArgs)
-        Throw New NotImplementedException("Hauptform")
+        Dim Dunkel As Color = Color.FromArgb(CInt(Flaeche.BackColor.R * 0.6), CInt(Flaeche.BackColor.G * 0.6), CInt(Flaeche.BackColor.B * 0.6))
+        e.Graphics.FillRectangle(New System.Drawing.Drawing2D.LinearGradientBrush(Flaeche.ClientRectangle, Flaeche.BackColor, Dunkel, Drawing2D.LinearGradientMode.Horizontal), Flaeche.ClientRectangle)
     End Sub
 
+    ''' <summary>
+    ''' Every second: the clock, the flow arrows and the Modbus progress. An arrow moves 10 pixels
+    ''' in its direction and starts again at its place in Tag after 20; the TOU arrows run the whole
+    ''' line and start again at Tag.
+    ''' </summary>
     Private Sub Timer_Aktualisierung_Tick(sender As Object, e As EventArgs) Handles Timer_Aktualisierung.Tick
-        Throw New NotImplementedException("Hauptform")
+        Label_Time.Text = Now.ToString("HH:mm")
+        For Each Pfeil As PictureBox In {Pfeil_DC_HOUSE, Pfeil_DC_GRID, Pfeil_BATT_HOUSE, Pfeil_HOUSE_GRID, Pfeil_GOE, Pfeil_Balcony}
+            Pfeil.Left += 10
+            If Pfeil.Left > CInt(Pfeil.Tag) + 20 Then Pfeil.Left = CInt(Pfeil.Tag)
+        Next
+        For Each Pfeil As PictureBox In {Pfeil_DC_BATT, Pfeil_GRID_HOUSE}
+            Pfeil.Left -= 10
+            If Pfeil.Left < CInt(Pfeil.Tag) - 20 Then Pfeil.Left = CInt(Pfeil.Tag)
+        Next
+        For Each Pfeil As PictureBox In {Pfeil_TOU, Pfeil1_TOU, Pfeil2_TOU}
+            Pfeil.Left -= 10
+            If Pfeil.Left < Linie_TOU.Left Then Pfeil.Left = CInt(Pfeil.Tag)
+        Next
+        ' Panel_MBProgress is 100 pixels wide, one per percent.
+        If Panel_MBProgress.Visible Then
+            Panel_MBProgress.Width = ModbusProgressInProzent
+            Label_MBUSPercent.Text = ModbusProgressInProzent.ToString & "%"
+        End If
+    End Sub
+
+    Private Sub Hauptform_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Values and clock run from the moment the window is up.
+        Timer_Werte.Enabled = True
+        Timer_Aktualisierung.Enabled = True
     End Sub
 
 End Class
