@@ -243,6 +243,7 @@ Partial Class Hauptform
         'ButtonGrid
         '
         Me.ButtonGrid.BackColor = System.Drawing.Color.OrangeRed
+        Me.ButtonGrid.ContextMenuStrip = Me.ContextMenuStrip_EPEX
         Me.ButtonGrid.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ButtonGrid.Font = New System.Drawing.Font("Microsoft YaHei UI", 48.0!, System.Drawing.FontStyle.Bold)
         Me.ButtonGrid.ForeColor = System.Drawing.Color.White

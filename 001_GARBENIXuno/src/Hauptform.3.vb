@@ -39,6 +39,38 @@ Partial Public Class Hauptform
 
     Private Sub ContextMenuStrip_Screenshots_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip_Screenshots.Opening
     End Sub
+
+    Private Sub StandardButtons_Paint(sender As Object, e As PaintEventArgs) Handles ButtonStatus.Paint, ButtonREPORTS.Paint, ButtonSMARTHOME.Paint, ButtonSettings.Paint, Button_Goe_Auto.Paint, Button_Goe_off.Paint, Button_Goe_on.Paint
+        FarbVerlauf(DirectCast(sender, Button), e)
+    End Sub
+
+    ''' <summary>
+    ''' The smaller tiles: value from FarbVerlauf, title (Tag) top left and unit (Name) top right.
+    ''' </summary>
+    Private Sub ButtonKachel_Paint(sender As Object, e As PaintEventArgs) Handles ButtonBatt.Paint, ButtonHauslast.Paint, ButtonGrid.Paint, ButtonToday.Paint, ButtonToday2.Paint, ButtonGOE.Paint
+        Dim Kachel As Button = DirectCast(sender, Button)
+        FarbVerlauf(Kachel, e)
+        e.Graphics.DrawString(Kachel.Tag.ToString, New Font(Kachel.Font.Name, 18, FontStyle.Regular), Brushes.White, New Point(20, 20))
+        e.Graphics.DrawString(Kachel.Name, New Font(Kachel.Font.Name, 18, FontStyle.Regular), Brushes.White, New Rectangle(0, 20, Kachel.Width - 20, 40), New StringFormat With {.Alignment = StringAlignment.Far})
+    End Sub
+
+    ''' <summary>
+    ''' The colour before the press is kept, so tiles and the wallbox button get back the colour
+    ''' they had at run time.
+    ''' </summary>
+    Private Sub ButtonDruecken(sender As Object, e As MouseEventArgs) Handles ButtonStatus.MouseDown, ButtonREPORTS.MouseDown, ButtonSMARTHOME.MouseDown, ButtonSettings.MouseDown, ButtonGOE.MouseDown, ButtonDC.MouseDown, ButtonBatt.MouseDown, ButtonHauslast.MouseDown, ButtonGrid.MouseDown, ButtonToday.MouseDown, ButtonToday2.MouseDown
+        Dim Knopf As Button = DirectCast(sender, Button)
+        BackupColor = Knopf.BackColor
+        Knopf.BackColor = Color.DarkSlateGray
+    End Sub
+    Private Sub ButtonLoslassen(sender As Object, e As MouseEventArgs) Handles ButtonStatus.MouseUp, ButtonREPORTS.MouseUp, ButtonSMARTHOME.MouseUp, ButtonSettings.MouseUp, ButtonGOE.MouseUp, ButtonDC.MouseUp, ButtonBatt.MouseUp, ButtonHauslast.MouseUp, ButtonGrid.MouseUp, ButtonToday.MouseUp, ButtonToday2.MouseUp
+        DirectCast(sender, Button).BackColor = BackupColor
+    End Sub
+
+    Private Sub Flaechen_Paint(sender As Object, e As PaintEventArgs) Handles Panel_EFPB_DC.Paint, Panel_EFPB_Houseload.Paint, Panel_EFPB_Balcony.Paint, Panel_EFPB_Grid.Paint, Panel_EFPB_Battery.Paint, Panel_Leistungsbalken.Paint, Panel_MBProgress.Paint, Panel_Goe.Paint,
+        Linie_BATT_HOUSE.Paint, Linie_DC_BAT_1.Paint, Linie_DC_BAT_3.Paint, Linie_DC_GRID_1.Paint, Linie_DC_HOUSE_1.Paint, Linie_GRID_HOUSE.Paint, Linie_HOUSE_GRID.Paint
+        FarbVerlaufPanel(DirectCast(sender, Panel), e)
+    End Sub
 #End Region
 
 #Region "Eigenschaften"
@@ -86,10 +118,93 @@ Partial Public Class Hauptform
 
 #Region "Touch"
 
-    Private Sub PictureBox_Modbus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox_Modbus.Click
+    Private Sub PictureBox_Modbus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox_Modbus.Click, ButtonSettings.Click
         TouchBeep()
         ' The settings form opens non-modal, so this form keeps running its timers behind it.
         FRM_Settings.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The other screens open over this one and close themselves.
+    ''' </summary>
+    Private Sub ButtonStatus_Click(sender As Object, e As EventArgs) Handles ButtonStatus.Click, ButtonREPORTS.Click, ButtonSMARTHOME.Click
+        TouchBeep()
+        If sender Is ButtonStatus Then FRM_Status.Show()
+        If sender Is ButtonREPORTS Then FRM_Reports.Show()
+        If sender Is ButtonSMARTHOME Then FRM_Smarthome.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Each click shows the next view of the tile; the choice is kept in the settings. DC has four
+    ''' views (ButtonDC_Paint), the battery two, the yields three (ZeigeErtrag).
+    ''' </summary>
+    Private Sub ButtonKachel_Click(sender As Object, e As EventArgs) Handles ButtonDC.Click, ButtonBatt.Click, ButtonToday.Click, ButtonToday2.Click
+        TouchBeep()
+        If sender Is ButtonDC Then My.Settings.ButtonVerhalten_DCPower = (My.Settings.ButtonVerhalten_DCPower + 1) Mod 4
+        If sender Is ButtonBatt Then My.Settings.ButtonVerhalten_BATT = (My.Settings.ButtonVerhalten_BATT + 1) Mod 2
+        If sender Is ButtonToday Then My.Settings.ButtonVerhalten_YIELDS = (My.Settings.ButtonVerhalten_YIELDS + 1) Mod 3
+        If sender Is ButtonToday2 Then My.Settings.ButtonVerhalten_YIELDS2 = (My.Settings.ButtonVerhalten_YIELDS2 + 1) Mod 3
+        My.Settings.Save()
+        ShowButton_DCPower()
+        ShowButton_BATT()
+        ShowButton_Today()
+        ShowButton_Today2()
+    End Sub
+
+    ''' <summary>
+    ''' A touch anywhere on the middle-right view shows the next one.
+    ''' </summary>
+    Private Sub Panel_MitteRechts_Click(sender As Object, e As EventArgs) Handles Panel_Grafik.Click, Panel_Leistungsbalken.Click, Panel_Sureplus.Click,
+        LabelSPLabel1.Click, LabelSPLabel2.Click, LabelSPLabel3.Click, Label_SP.Click, Label_SP1.Click, Label_SP2.Click,
+        Label_EFPB_DC.Click, Label_EFPB_Houseload.Click, Label_EFPB_Grid.Click, Label_EFPB_Battery.Click,
+        Panel_EFPB_DC.Click, Panel_EFPB_Houseload.Click, Panel_EFPB_Balcony.Click, Panel_EFPB_Grid.Click, Panel_EFPB_Battery.Click,
+        Label_FG_DC.Click, Label_FG_Haus.Click, Label_FG_Grid.Click, Label_FG_Batterie.Click, Label_FG_Goe.Click, Label_FG_BALCONY.Click, Label_SF_BattProzent.Click,
+        Pfeil_DC_HOUSE.Click, Pfeil_DC_GRID.Click, Pfeil_DC_BATT.Click, Pfeil_BATT_HOUSE.Click, Pfeil_GRID_HOUSE.Click, Pfeil_HOUSE_GRID.Click, Pfeil_GOE.Click, Pfeil_Balcony.Click,
+        PictureBoxSOLAR.Click, PictureBoxHOUSE.Click, PictureBoxGRID.Click, PictureBoxBALCONY.Click, PictureBox_Batt.Click, PictureBox_GOE.Click
+        TouchBeep()
+        My.Settings.InfosMitteRechts = (My.Settings.InfosMitteRechts + 1) Mod 3
+        My.Settings.Save()
+        ZeigeMitteRechts()
+    End Sub
+
+    Private Sub ButtonGOE_Click(sender As Object, e As EventArgs) Handles ButtonGOE.Click
+        TouchBeep()
+        ShowButton_GOE()
+        Panel_Goe.Location = New Point(0, 0)
+        Panel_Goe.BringToFront()
+        Panel_Goe.Visible = True
+    End Sub
+
+    Private Sub Panel_Back_Click(sender As Object, e As EventArgs) Handles Panel_Back.Click, PictureBox_Back.Click, Label_Main.Click
+        TouchBeep()
+        Panel_Goe.Visible = False
+    End Sub
+
+    Private Sub Button_Goe_Click(sender As Object, e As EventArgs) Handles Button_Goe_Auto.Click, Button_Goe_off.Click, Button_Goe_on.Click
+        TouchBeep()
+        If sender Is Button_Goe_Auto Then WallboxManuellSchalten("GOEAUTO")
+        If sender Is Button_Goe_off Then WallboxManuellSchalten("GOEOFF")
+        If sender Is Button_Goe_on Then WallboxManuellSchalten("GOEON")
+    End Sub
+
+    ''' <summary>
+    ''' Current from 6 A (the charger's least) to GOE_MAXAMPERE, 1 or 3 phases. While the wallbox is
+    ''' switched on by hand, the new values go to it at once.
+    ''' </summary>
+    Private Sub PfeilGOE_Click(sender As Object, e As EventArgs) Handles PfeilGOEAmpUp.Click, PfeilGOEAmpUp.DoubleClick, PfeilGOEAmpDown.Click, PfeilGOEAmpDown.DoubleClick,
+        PfeilGOEPhasesUp.Click, PfeilGOEPhasesUp.DoubleClick, PfeilGOEPhasesDown.Click, PfeilGOEPhasesDown.DoubleClick
+        TouchBeep()
+        If sender Is PfeilGOEAmpUp And My.Settings.GOE_Ampere < My.Settings.GOE_MAXAMPERE Then My.Settings.GOE_Ampere += 1
+        If sender Is PfeilGOEAmpDown And My.Settings.GOE_Ampere > 6 Then My.Settings.GOE_Ampere -= 1
+        If sender Is PfeilGOEPhasesUp Then My.Settings.GOE_Phases = 3
+        If sender Is PfeilGOEPhasesDown Then My.Settings.GOE_Phases = 1
+        If My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 2 Then WallboxStart(My.Settings.GOE_Ampere, My.Settings.GOE_Phases)
+        ShowButton_GOE()
+    End Sub
+
+    Private Sub Hauptform_MouseDown(sender As Object, e As MouseEventArgs) Handles Label_Output.MouseDown, Label_Time.MouseDown, Label_Titel.MouseDown, PictureBox_UnoLogo.MouseDown, Me.MouseDown
+        ' Start of a drag for Hauptform_MouseMove.
+        ptMouseDownPos = e.Location
     End Sub
 
     Private Sub Timer_SpracheNachSettings_Tick(sender As Object, e As EventArgs) Handles Timer_SpracheNachSettings.Tick
