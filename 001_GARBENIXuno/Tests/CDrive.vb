@@ -1,6 +1,6 @@
 ''' <summary>
-''' Gives each test class a fresh working folder laid as the program's C: drive by
-''' stubs/cdrive.sh, and makes it the current folder.
+''' Gives each test a fresh start: the settings at their defaults and a fresh working folder laid
+''' as the program's C: drive by stubs/cdrive.sh, made the current folder.
 ''' </summary>
 Public Module CDrive
     Public ReadOnly RepoRoot As String = FindeRepo()
@@ -14,6 +14,7 @@ Public Module CDrive
     End Function
 
     Public Function Neu() As String
+        GARBENIX.uno.My.MySettings.Default.Reset()
         Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "garbenix-test-" & Guid.NewGuid().ToString("N"))
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & IO.Path.Combine(RepoRoot, "stubs", "cdrive.sh") & """ """ & d & """") With {.UseShellExecute = False})
         p.WaitForExit()

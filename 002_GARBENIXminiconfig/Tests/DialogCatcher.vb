@@ -9,6 +9,7 @@ Public Class DialogCatcher
 
     Public ReadOnly Texts As New List(Of String)
     Private ReadOnly Antwort As DialogResult
+    Private ReadOnly Gesehen As New HashSet(Of Form)
     Private WithEvents Uhr As New Timer With {.Interval = 50}
 
     Public Sub New(Optional answer As DialogResult = DialogResult.OK)
@@ -24,7 +25,8 @@ Public Class DialogCatcher
 
     Private Sub Uhr_Tick(sender As Object, e As EventArgs) Handles Uhr.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal Then Continue For
+            ' A dialog is answered one tick after it was first seen, when its Load has run.
+            If Not f.Modal OrElse Gesehen.Add(f) Then Continue For
             Dim feld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If feld IsNot Nothing Then
                 Texts.Add(CStr(feld.GetValue(f)))
