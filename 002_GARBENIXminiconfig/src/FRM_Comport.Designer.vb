@@ -161,7 +161,7 @@ Partial Class FRM_Comport
         Me.Button_Transfer.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Transfer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Transfer.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Transfer.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Transfer.ForeColor = System.Drawing.Color.Black
         Me.Button_Transfer.Image = My.Resources.Resources.sendenempfangen
         Me.Button_Transfer.Location = New System.Drawing.Point(17, 237)
         Me.Button_Transfer.Name = "Button_Transfer"

@@ -213,7 +213,7 @@ Partial Class FRM_Fronius
         Me.Button_Save1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Save1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Save1.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Save1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Save1.ForeColor = System.Drawing.Color.Black
         Me.Button_Save1.Image = My.Resources.Resources.floppyicon16
         Me.Button_Save1.Location = New System.Drawing.Point(8, 383)
         Me.Button_Save1.Name = "Button_Save1"
@@ -478,7 +478,7 @@ Partial Class FRM_Fronius
         Me.Button_Save2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Save2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Save2.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Save2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Save2.ForeColor = System.Drawing.Color.Black
         Me.Button_Save2.Image = My.Resources.Resources.floppyicon16
         Me.Button_Save2.Location = New System.Drawing.Point(8, 383)
         Me.Button_Save2.Name = "Button_Save2"
@@ -746,7 +746,7 @@ Partial Class FRM_Fronius
         Me.Button_Save3.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Save3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Save3.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Save3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Save3.ForeColor = System.Drawing.Color.Black
         Me.Button_Save3.Image = My.Resources.Resources.floppyicon16
         Me.Button_Save3.Location = New System.Drawing.Point(8, 383)
         Me.Button_Save3.Name = "Button_Save3"

@@ -393,7 +393,7 @@ Partial Class FRM_Hauptform
         Me.Button_TestHuawei.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_TestHuawei.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_TestHuawei.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_TestHuawei.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_TestHuawei.ForeColor = System.Drawing.Color.Black
         Me.Button_TestHuawei.Image = My.Resources.Resources.sendenempfangen
         Me.Button_TestHuawei.Location = New System.Drawing.Point(262, 79)
         Me.Button_TestHuawei.Name = "Button_TestHuawei"
@@ -632,7 +632,7 @@ Partial Class FRM_Hauptform
         Me.Button_TestFronius.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_TestFronius.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_TestFronius.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_TestFronius.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_TestFronius.ForeColor = System.Drawing.Color.Black
         Me.Button_TestFronius.Image = My.Resources.Resources.fragezeichen_inverted
         Me.Button_TestFronius.Location = New System.Drawing.Point(262, 79)
         Me.Button_TestFronius.Name = "Button_TestFronius"
@@ -750,7 +750,7 @@ Partial Class FRM_Hauptform
         Me.Button_TestBalcony.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_TestBalcony.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_TestBalcony.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_TestBalcony.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_TestBalcony.ForeColor = System.Drawing.Color.Black
         Me.Button_TestBalcony.Image = My.Resources.Resources.sendenempfangen
         Me.Button_TestBalcony.Location = New System.Drawing.Point(332, 113)
         Me.Button_TestBalcony.Name = "Button_TestBalcony"
@@ -1162,7 +1162,7 @@ Partial Class FRM_Hauptform
         Me.Button_SP_Test.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_SP_Test.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_SP_Test.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_SP_Test.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_SP_Test.ForeColor = System.Drawing.Color.Black
         Me.Button_SP_Test.Image = My.Resources.Resources.sendenempfangen
         Me.Button_SP_Test.Location = New System.Drawing.Point(339, 139)
         Me.Button_SP_Test.Name = "Button_SP_Test"
@@ -1548,7 +1548,7 @@ Partial Class FRM_Hauptform
         Me.Button_TestTemperatur.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_TestTemperatur.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_TestTemperatur.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_TestTemperatur.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_TestTemperatur.ForeColor = System.Drawing.Color.Black
         Me.Button_TestTemperatur.Image = My.Resources.Resources.temperatureicon
         Me.Button_TestTemperatur.Location = New System.Drawing.Point(9, 231)
         Me.Button_TestTemperatur.Name = "Button_TestTemperatur"
@@ -1738,7 +1738,7 @@ Partial Class FRM_Hauptform
         Me.Button_TestClient.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_TestClient.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_TestClient.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_TestClient.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_TestClient.ForeColor = System.Drawing.Color.Black
         Me.Button_TestClient.Image = My.Resources.Resources.sendenempfangen
         Me.Button_TestClient.Location = New System.Drawing.Point(164, 114)
         Me.Button_TestClient.Name = "Button_TestClient"
@@ -1818,7 +1818,7 @@ Partial Class FRM_Hauptform
         Me.Button_Transfer.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Transfer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Transfer.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Transfer.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Transfer.ForeColor = System.Drawing.Color.Black
         Me.Button_Transfer.Image = My.Resources.Resources.sendenempfangen
         Me.Button_Transfer.Location = New System.Drawing.Point(314, 517)
         Me.Button_Transfer.Name = "Button_Transfer"
@@ -1835,7 +1835,7 @@ Partial Class FRM_Hauptform
         Me.Button_ClosePreview.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_ClosePreview.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_ClosePreview.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_ClosePreview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_ClosePreview.ForeColor = System.Drawing.Color.Black
         Me.Button_ClosePreview.Image = My.Resources.Resources.abbruch_12
         Me.Button_ClosePreview.Location = New System.Drawing.Point(836, 15)
         Me.Button_ClosePreview.Name = "Button_ClosePreview"
@@ -1853,7 +1853,7 @@ Partial Class FRM_Hauptform
         Me.Button_GARBENIXApp.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_GARBENIXApp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_GARBENIXApp.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_GARBENIXApp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_GARBENIXApp.ForeColor = System.Drawing.Color.Black
         Me.Button_GARBENIXApp.Image = My.Resources.Resources.zahnrad
         Me.Button_GARBENIXApp.Location = New System.Drawing.Point(529, 178)
         Me.Button_GARBENIXApp.Name = "Button_GARBENIXApp"
@@ -1870,7 +1870,7 @@ Partial Class FRM_Hauptform
         Me.Button_Client.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Client.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Client.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Client.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Client.ForeColor = System.Drawing.Color.Black
         Me.Button_Client.Image = My.Resources.Resources.zahnrad
         Me.Button_Client.Location = New System.Drawing.Point(649, 178)
         Me.Button_Client.Name = "Button_Client"
@@ -1887,7 +1887,7 @@ Partial Class FRM_Hauptform
         Me.Button_Temperatures.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Temperatures.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Temperatures.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Temperatures.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Temperatures.ForeColor = System.Drawing.Color.Black
         Me.Button_Temperatures.Image = My.Resources.Resources.temperatureicon
         Me.Button_Temperatures.Location = New System.Drawing.Point(176, 178)
         Me.Button_Temperatures.Name = "Button_Temperatures"
@@ -1904,7 +1904,7 @@ Partial Class FRM_Hauptform
         Me.Button_Surplus.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Surplus.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Surplus.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Surplus.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Surplus.ForeColor = System.Drawing.Color.Black
         Me.Button_Surplus.Image = My.Resources.Resources.zahnrad
         Me.Button_Surplus.Location = New System.Drawing.Point(322, 178)
         Me.Button_Surplus.Name = "Button_Surplus"
@@ -1921,7 +1921,7 @@ Partial Class FRM_Hauptform
         Me.Button_MenueBalkony.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_MenueBalkony.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_MenueBalkony.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_MenueBalkony.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_MenueBalkony.ForeColor = System.Drawing.Color.Black
         Me.Button_MenueBalkony.Image = My.Resources.Resources.zahnrad
         Me.Button_MenueBalkony.Location = New System.Drawing.Point(12, 178)
         Me.Button_MenueBalkony.Name = "Button_MenueBalkony"
@@ -1938,7 +1938,7 @@ Partial Class FRM_Hauptform
         Me.Button_MenueFronius.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_MenueFronius.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_MenueFronius.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_MenueFronius.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_MenueFronius.ForeColor = System.Drawing.Color.Black
         Me.Button_MenueFronius.Image = My.Resources.Resources.zahnrad
         Me.Button_MenueFronius.Location = New System.Drawing.Point(177, 12)
         Me.Button_MenueFronius.Name = "Button_MenueFronius"
@@ -1955,7 +1955,7 @@ Partial Class FRM_Hauptform
         Me.Button_Preview.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Preview.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Preview.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Preview.ForeColor = System.Drawing.Color.Black
         Me.Button_Preview.Image = My.Resources.Resources.line
         Me.Button_Preview.Location = New System.Drawing.Point(520, 517)
         Me.Button_Preview.Name = "Button_Preview"
@@ -1972,7 +1972,7 @@ Partial Class FRM_Hauptform
         Me.Button_Save.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_Save.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_Save.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_Save.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Save.ForeColor = System.Drawing.Color.Black
         Me.Button_Save.Image = My.Resources.Resources.microsd
         Me.Button_Save.Location = New System.Drawing.Point(727, 517)
         Me.Button_Save.Name = "Button_Save"
@@ -1989,7 +1989,7 @@ Partial Class FRM_Hauptform
         Me.Button_MenueHuawei.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button_MenueHuawei.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button_MenueHuawei.Font = New System.Drawing.Font("Microsoft YaHei UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button_MenueHuawei.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_MenueHuawei.ForeColor = System.Drawing.Color.Black
         Me.Button_MenueHuawei.Image = My.Resources.Resources.zahnrad
         Me.Button_MenueHuawei.Location = New System.Drawing.Point(11, 12)
         Me.Button_MenueHuawei.Name = "Button_MenueHuawei"
