@@ -10,6 +10,11 @@ Partial Public Class FRM_Settings
         PanelP1.Visible = False
     End Sub
 
+    Private Sub Button_P1Enable_Click(sender As Object, e As EventArgs) Handles Button_P1Enable.Click
+        My.Settings.P1Active = True
+        PanelP1.Visible = False
+    End Sub
+
     '!!!!!!!!!!!!!!!!!!!!!!!IP ADDRESSES!!!!!!!!!!!!!!!!!!!!!!!!
 
     Private Sub TextBox_P1IP_TextChanged(sender As Object, e As EventArgs) Handles TextBox_P1IP.TextChanged
