@@ -153,14 +153,10 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub GoeOpensTestsTheWallboxAndSetShowsThePriceMode()
-        Dim f = Zeige()
-        Using d As New DialogCatcher
-            f.ButtonGOE.PerformClick()
-            Assert.Contains("FRM_Goe", d.AllText)
-        End Using
         S.GOE_DATASOURCE = 0
-        Dim g As New FRM_Goe
-        g.Show()
+        Dim f = Zeige()
+        f.ButtonGOE.PerformClick()
+        Dim g = Application.OpenForms.OfType(Of FRM_Goe)().Single()
         Using s As New LoopbackHttp, d As New DialogCatcher
             s.Antworten("/api/status?filter=amp,psm,frc,fna,modelStatus,car,err,tpa") = "{""amp"":16,""car"":1}"
             g.TextBoxGOEIP.Text = s.Adresse
@@ -179,12 +175,8 @@ Public Class SettingsTests
     Public Sub SurplusRuleTestSwitchesOnAndOffReportsErrorsAndKeepsTheRulesFile()
         LadeSurePlus()
         Dim f = Zeige()
-        Using d As New DialogCatcher
-            f.ButtonSUREPLUS.PerformClick()
-            Assert.Contains("FRM_Sureplus", d.AllText)
-        End Using
-        Dim sp As New FRM_Sureplus
-        sp.Show()
+        f.ButtonSUREPLUS.PerformClick()
+        Dim sp = Application.OpenForms.OfType(Of FRM_Sureplus)().Single()
         Dim tot As String
         Using s As New LoopbackHttp, d As New DialogCatcher
             s.Antworten("/relay/0?turn=on") = "{}"
@@ -228,14 +220,13 @@ Public Class SettingsTests
         ReDim EPEX(9000)
         S.EPEXLand = 0
         Dim f = Zeige()
-        Using d As New DialogCatcher
-            f.Button_Awattar.PerformClick()
-            Assert.Contains("EPEX Spot", d.AllText)
-        End Using
+        f.Button_Awattar.PerformClick()
+        Dim a = Application.OpenForms.OfType(Of FRM_Awattar)().Single()
         Dim stunde As Integer = Today.DayOfYear * 24
         Assert.Equal(1, EPEX(stunde + 3).ranking)
         Assert.Equal(100, EPEX(stunde + 4).ranking)
-        Assert.Contains("1,000 - 10,000 ct", Global.GARBENIX.uno.My.MyProject.Forms.FRM_Awattar.Label_Werte.Text)
+        Assert.Contains("1,000 - 10,000 ct", a.Label_Werte.Text)
+        a.Close()
         ReDim EPEX(9000)
         LadeEPEX()
         Assert.Equal(1, EPEX(stunde + 3).ranking)

@@ -408,8 +408,9 @@ Partial Public Class FRM_Settings
         DirectCast(sender, ComboBox).DroppedDown = True
     End Sub
 
-    Private Sub ComboBoxBALCONYDevice1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxBALCONYDevice1.SelectedIndexChanged, ComboBoxBALCONYDevice2.SelectedIndexChanged,
+    Private Sub Ohne_Aktion(sender As Object, e As EventArgs) Handles ComboBoxBALCONYDevice1.SelectedIndexChanged, ComboBoxBALCONYDevice2.SelectedIndexChanged,
         CheckBoxSMARTMETERAVAILABLE.CheckedChanged, Panel_Back.Paint
+        ' Nothing to do here: these choices take effect by Click, Set, Test and Save.
     End Sub
 
     Private Sub Panel_Progress_Paint(sender As Object, e As PaintEventArgs) Handles Panel_Progress.Paint
@@ -423,8 +424,9 @@ Partial Public Class FRM_Settings
     End Sub
 
     Private Sub FRM_Settings_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The main form takes the language once the settings are closed.
-        Hauptform.Timer_SpracheNachSettings.Enabled = True
+        ' The main form takes the language once the user leaves the settings; on Application.Restart
+        ' (ApplicationExitCall) the main form is already gone.
+        If e.CloseReason = CloseReason.UserClosing Then Hauptform.Timer_SpracheNachSettings.Enabled = True
     End Sub
 
     Private Sub CheckBoxBATTERYAVAILABLE_Click(sender As Object, e As EventArgs) Handles CheckBoxBATTERYAVAILABLE.Click, CheckBoxSMARTMETERAVAILABLE.Click, CheckBoxRECORDSTRINGDATA.Click
@@ -440,19 +442,23 @@ Partial Public Class FRM_Settings
         PanelP1.Visible = True
     End Sub
 
+    ''' <summary>
+    ''' Opened like the settings themselves, not modally: Application.Restart from a nested modal
+    ''' loop (go-e Save & Restart) leaves the old process running under Mono.
+    ''' </summary>
     Private Sub ButtonGOE_Click(sender As Object, e As EventArgs) Handles ButtonGOE.Click
         TouchBeep()
-        FRM_Goe.ShowDialog()
+        FRM_Goe.Show()
     End Sub
 
     Private Sub ButtonSUREPLUS_Click(sender As Object, e As EventArgs) Handles ButtonSUREPLUS.Click
         TouchBeep()
-        FRM_Sureplus.ShowDialog()
+        FRM_Sureplus.Show()
     End Sub
 
     Private Sub Button_Awattar_Click(sender As Object, e As EventArgs) Handles Button_Awattar.Click
         TouchBeep()
-        FRM_Awattar.ShowDialog()
+        FRM_Awattar.Show()
     End Sub
 
     Private Sub Button_ModbusConfig_Click(sender As Object, e As EventArgs) Handles Button_ModbusConfig.Click
