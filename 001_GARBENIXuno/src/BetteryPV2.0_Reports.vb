@@ -435,7 +435,7 @@ Partial Public Class FRM_Reports
 
     End Sub
 
-    Private Sub ButtonTESTANDSAVE_Paint(sender As Object, e As PaintEventArgs) Handles ButtonString1_1.Paint, ButtonString1_2.Paint, ButtonString1_3.Paint, ButtonString1_4.Paint, ButtonString1_5.Paint, ButtonString1_6.Paint, ButtonString1_7.Paint, ButtonString1_8.Paint, ButtonString2_1.Paint, ButtonString2_2.Paint, ButtonString2_3.Paint, ButtonString2_4.Paint, ButtonString2_5.Paint, ButtonString2_6.Paint, ButtonString2_7.Paint, ButtonString2_8.Paint, ButtonString3_1.Paint, ButtonString3_2.Paint, ButtonString3_3.Paint, ButtonString3_4.Paint, ButtonString3_5.Paint, ButtonString3_6.Paint, ButtonString3_7.Paint, ButtonString3_8.Paint
+    Private Sub ButtonTESTANDSAVE_Paint(sender As Object, e As PaintEventArgs) Handles ButtonString1_1.Paint, ButtonString1_2.Paint, ButtonString1_3.Paint, ButtonString1_4.Paint, ButtonString1_5.Paint, ButtonString1_6.Paint, ButtonString1_7.Paint, ButtonString1_8.Paint, ButtonString2_1.Paint, ButtonString2_2.Paint, ButtonString2_3.Paint, ButtonString2_4.Paint, ButtonString2_5.Paint, ButtonString2_6.Paint, ButtonString2_7.Paint, ButtonString2_8.Paint, ButtonString3_1.Paint, ButtonString3_2.Paint, ButtonString3_3.Paint, ButtonString3_4.Paint, ButtonString3_5.Paint, ButtonString3_6.Paint, ButtonString3_7.Paint, ButtonString3_8.Paint, ButtonDC.Paint, ButtonStrings.Paint, ButtonBattery.Paint, ButtonSmartmeter.Paint, ButtonGoe.Paint, ButtonToday.Paint, ButtonArchive.Paint, ButtonOK.Paint
         Dim Quelle As System.Windows.Forms.Button = CType(sender, Button)
         Hauptform.FarbVerlauf(Quelle, e)
     End Sub

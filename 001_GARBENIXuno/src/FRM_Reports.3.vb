@@ -202,7 +202,7 @@ Partial Public Class FRM_Reports
         If Reportart = 5 Then Button_Smarthome_Click(sender, e)
     End Sub
 
-    Private Sub Panel_back_Paint(sender As Object, e As PaintEventArgs) Handles Panel_back.Paint
+    Private Sub Panel_back_Paint(sender As Object, e As PaintEventArgs) Handles Panel_back.Paint, PanelControl.Paint
 
     End Sub
 
@@ -391,12 +391,226 @@ Partial Public Class FRM_Reports
         Panel_Preis.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Draws the report chosen by Reportart (0 DC, 1 Battery, 2 Smartmeter, 3 Strings, 4 Fronius
+    ''' autonomy, 5 smart home) for the loaded day, or the daily peaks of the year view.
+    ''' </summary>
     Public Sub ErstelleReport()
-        Throw New NotImplementedException("FRM_Reports")
+        ' The report draws into the same bitmap; clearing the image first makes the panel repaint.
+        PanelControl.BackgroundImage = Nothing
+        Zeigedatum()
+        EPEXTag = Auswertungsdatum
+        ' The year view holds no strings, autonomy or smart-home values and shows DC for them.
+        Dim Art As Integer = Reportart
+        If JahresAuswertung And Art > 2 Then Art = 0
+        ButtonDeviceMinus.Visible = (Art = 5)
+        ButtonDevicePlus.Visible = (Art = 5)
+        Label_Smarthomedevice.Visible = (Art = 5)
+        ComboBox_SmartHome.Visible = (Art = 5)
+        Label_Title.Text = {"DC-Power", "Battery", "Smartmeter", "Strings", "Autonomy", "Smart home"}(Art)
+        If JahresAuswertung Then
+            BerechneJahresAuswertung()
+        Else
+            Auswertung_Tageskosten()
+            Select Case Art
+                Case 3 : Auswertung_Strings() : Exit Sub
+                Case 4 : Auswertung_Fronius() : Exit Sub
+                Case 5 : Auswertung_Smarthome() : Exit Sub
+            End Select
+        End If
+
+        Dim Quelle() As LogStructure = If(JahresAuswertung, JahresDatenAnsicht, LoggingDatenAnsicht)
+        Dim Anzahl As Integer = If(JahresAuswertung, 366, 1440)
+        Dim Namen() As String = {"DC", "Inverter 1", "Inverter 2", "Inverter 3", "Balcony"}
+        Dim Farben() As Color = {Color.Orange, Color.DeepSkyBlue, Color.Yellow, Color.Magenta, Color.YellowGreen}
+        If Art = 1 Then Namen = {"Battery SOC"} : Farben = {Color.OrangeRed}
+        If Art = 2 Then Namen = {"House load", "From grid", "To grid"} : Farben = {Color.DeepSkyBlue, Color.OrangeRed, Color.YellowGreen}
+        Dim Werte(Namen.Length - 1, Anzahl) As Double
+        Dim Spitze(Namen.Length - 1) As Double
+        Dim Summe(Namen.Length - 1) As Double
+        Dim Maximum As Double = 0.00001
+        For n = 1 To Anzahl
+            With Quelle(n)
+                Select Case Art
+                    Case 1
+                        Werte(0, n) = .BatterySOC
+                    Case 2
+                        Werte(0, n) = .HouseLoad
+                        Werte(1, n) = .FromGrid * -1
+                        Werte(2, n) = .ToGrid
+                    Case Else
+                        Werte(0, n) = .DCGesamtLeistung
+                        Werte(1, n) = .InverterPower1
+                        Werte(2, n) = .InverterPower2
+                        Werte(3, n) = .InverterPower3
+                        Werte(4, n) = .Balcony + .Balcony1 + .Balcony2
+                End Select
+            End With
+            For k = 0 To Namen.Length - 1
+                If Werte(k, n) > Spitze(k) Then Spitze(k) = Werte(k, n)
+                Summe(k) += Werte(k, n) / 60
+            Next
+        Next
+        If Spitze.Max > Maximum Then Maximum = Spitze.Max
+        Dim Einheit As String = " kW"
+        If Art = 1 Then Maximum = 100 : Einheit = " %"
+
+        ' Day: 1440 minutes over 1152 px, zoomed to 06 - 20 h as in Auswertung_Strings; year: 366
+        ' days over 1152 px.
+        Dim Multiplikator As Double = 1.25
+        Dim Startwert As Integer = 1
+        If JahresAuswertung Then
+            Multiplikator = 366 / 1152
+        ElseIf CheckBoxZOOM.Checked Then
+            Multiplikator = 0.762
+            Startwert = 455
+        End If
+        Dim LinksAbstand As Integer = 100
+        Dim BalkenHoehe As Integer = PanelControl.Height - 30
+        Dim Umrechnung As Double = BalkenHoehe / 100
+        Dim PenKurve As New Pen(Color.Orange, 2)
+
+        Using XGraphic As Graphics = Graphics.FromImage(ZeichenFlaeche)
+            XGraphic.SmoothingMode = SmoothingMode.AntiAlias
+            XGraphic.CompositingQuality = CompositingQuality.HighQuality
+            XGraphic.Clear(Color.Black)
+
+            XGraphic.DrawLine(PenDarkGray, LinksAbstand, 0, PanelControl.Width, 0)
+            XGraphic.DrawString(FormatNumber(Maximum, 1) & Einheit, Schriftart16, Brushes.Gray, 10, -5)
+            XGraphic.DrawLine(PenDarkGray, LinksAbstand, PanelControl.Height - 28, PanelControl.Width, PanelControl.Height - 28)
+            XGraphic.DrawString("0" & Einheit, Schriftart16, Brushes.Gray, 10, PanelControl.Height - 28)
+            Dim Stufe As Integer = (PanelControl.Height - 30) / 4
+            For y = 1 To 3
+                XGraphic.DrawLine(PenDarkGray, LinksAbstand, Stufe * y, PanelControl.Width, Stufe * y)
+                XGraphic.DrawString(FormatNumber(Maximum / 4 * (4 - y), 1) & Einheit, Schriftart16, Brushes.Gray, 10, Stufe * y)
+            Next
+
+            'Beschriftung X-Achse
+            If JahresAuswertung Then
+                For x = 1 To 12
+                    XGraphic.DrawString(Format(x, "00"), Schriftart16, Brushes.Gray, LinksAbstand + (x - 1) * 96, PanelControl.Height - 25)
+                Next
+            ElseIf CheckBoxZOOM.Checked Then
+                For x = 6 To 20
+                    XGraphic.DrawString(Format(x, "00"), Schriftart16, Brushes.Gray, LinksAbstand + (x - 6) * 80, PanelControl.Height - 25)
+                Next
+            Else
+                For x = 1 To 23
+                    XGraphic.DrawString(Format(x, "00"), Schriftart16, Brushes.Gray, LinksAbstand - 16 + CInt(x * 48.17), PanelControl.Height - 25)
+                Next
+            End If
+
+            Dim ZeilenCounter As Integer = 5
+            For k = 0 To Namen.Length - 1
+                ' A series that stays at zero is left out, with its legend.
+                If Spitze(k) = 0 Then Continue For
+                For n = 1 To Anzahl - 1
+                    Dim PixelLinks As Integer = CInt(n / Multiplikator) - Startwert
+                    Dim PuffferRechts As Integer = Umrechnung * 100 / Maximum * Werte(k, n)
+                    Dim PuffferLinks As Integer = Umrechnung * 100 / Maximum * Werte(k, n + 1)
+                    If PixelLinks >= 0 And (PuffferRechts > 0 Or PuffferLinks > 0) Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenKurve, Farben(k)), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
+                Next
+                Dim Legende As String = Namen(k)
+                If My.Settings.ShowReportValues = 1 And Not JahresAuswertung And Art <> 1 Then Legende &= ":  " & FormatNumber(Summe(k), 2) & " kWh"
+                XGraphic.DrawString(Legende, Schriftart16, New SolidBrush(Farben(k)), 120, ZeilenCounter)
+                ZeilenCounter += 24
+            Next
+        End Using
+
+        PanelControl.BackgroundImage = ZeichenFlaeche
     End Sub
 
     Public Function Round1Pencil(DerPen As Pen, DieFarbe As Color) As Pen
-        Throw New NotImplementedException("FRM_Reports")
+        Round1Pencil = FRM_Awattar.Round2Pencil(DerPen, DieFarbe)
+        Round1Pencil.Width = 1
     End Function
+
+    Private Sub FRM_Reports_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.Left = Hauptform.Left
+        Me.Top = Hauptform.Top
+        For Each Knopf As Button In {ButtonDC, ButtonStrings, ButtonBattery, ButtonSmartmeter, ButtonGoe, ButtonToday, ButtonArchive, ButtonOK}
+            Hauptform.RoundButton(Knopf, " ", " ")
+        Next
+        ZeichenFlaeche = New Bitmap(PanelControl.Width, PanelControl.Height)
+        ' Entry n is smart-home slot n + 1, as Auswertung_Smarthome reads it.
+        For i = 1 To 35
+            ComboBox_SmartHome.Items.Add(i.ToString & ": " & SmartHomeButtons(i).buttontext)
+        Next
+        ComboBox_SmartHome.SelectedIndex = 0
+        Auswertungsdatum = Now
+        LadeLoggingAnsicht(Auswertungsdatum)
+        LadeSPLoggingAnsicht(Auswertungsdatum)
+        ErstelleReport()
+    End Sub
+
+    Private Sub ButtonDC_Click(sender As Object, e As EventArgs) Handles ButtonDC.Click, ButtonBattery.Click, ButtonSmartmeter.Click, ButtonGoe.Click
+        TouchBeep()
+        Reportart = Array.IndexOf(New Object() {ButtonDC, ButtonBattery, ButtonSmartmeter, Nothing, ButtonGoe}, sender)
+        ErstelleReport()
+    End Sub
+
+    Private Sub ButtonStrings_Click(sender As Object, e As EventArgs) Handles ButtonStrings.Click
+        TouchBeep()
+        Reportart = 3
+        ZeigeStringButtons()
+        Panel_Strings.Visible = True
+    End Sub
+
+    Private Sub ButtonLinks_Click(sender As Object, e As EventArgs) Handles ButtonLinks.Click, ButtonRechts.Click
+        If JahresAuswertung Then
+            If sender Is ButtonLinks Then PfeilYearDown_Click(sender, e) Else PfeilYearUp_Click(sender, e)
+            ButtonYear_Click(sender, e)
+        Else
+            If sender Is ButtonLinks Then PfeilDayDown_Click(sender, e) Else PfeilDayUp_Click(sender, e)
+            ButtonOK_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub ButtonToday_Click(sender As Object, e As EventArgs) Handles ButtonToday.Click
+        ' Leaving another year drops its year figures, as the year arrows do.
+        If Year(Auswertungsdatum) <> Year(Now) Then PfeilYearUp_Click(sender, e)
+        Auswertungsdatum = Now
+        ButtonOK_Click(sender, e)
+    End Sub
+
+    Private Sub ButtonArchive_Click(sender As Object, e As EventArgs) Handles ButtonArchive.Click
+        TouchBeep()
+        Zeigedatum()
+        Panel_Kalender.Left = PanelControl.Left
+        Panel_Kalender.Top = PanelControl.Top
+        Panel_Kalender.Visible = True
+    End Sub
+
+    Private Sub CheckBoxZOOM_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxZOOM.CheckedChanged
+        ' Also raised in InitializeComponent, before Me.Load has made the drawing surface.
+        If ZeichenFlaeche IsNot Nothing Then ErstelleReport()
+    End Sub
+
+    Private Sub CheckBoxZOOM_MouseUp(sender As Object, e As MouseEventArgs) Handles CheckBoxZOOM.MouseUp
+        TouchBeep()
+    End Sub
+
+    Private Sub PictureBox_Back_Click(sender As Object, e As EventArgs) Handles PictureBox_Back.Click, Panel_back.Click, Label_Titel.Click
+        TouchBeep()
+        Me.Close()
+    End Sub
+
+    Private Sub ButtonDruecken(sender As Object, e As MouseEventArgs) Handles ButtonDC.MouseDown, ButtonStrings.MouseDown, ButtonBattery.MouseDown, ButtonSmartmeter.MouseDown, ButtonGoe.MouseDown, ButtonToday.MouseDown, ButtonArchive.MouseDown, ButtonOK.MouseDown
+        CType(sender, Button).BackColor = Color.DarkSlateGray
+    End Sub
+
+    ''' <summary>
+    ''' MouseUp resets all eight buttons to their designer colours.
+    ''' </summary>
+    Private Sub ButtonLoslassen(sender As Object, e As MouseEventArgs) Handles ButtonDC.MouseUp, ButtonStrings.MouseUp, ButtonBattery.MouseUp, ButtonSmartmeter.MouseUp, ButtonGoe.MouseUp, ButtonToday.MouseUp, ButtonArchive.MouseUp, ButtonOK.MouseUp
+        ButtonDC.BackColor = Color.DodgerBlue
+        ButtonStrings.BackColor = Color.DodgerBlue
+        ButtonBattery.BackColor = Color.OrangeRed
+        ButtonSmartmeter.BackColor = Color.Orange
+        ButtonGoe.BackColor = Color.MediumSeaGreen
+        ButtonToday.BackColor = Color.Orange
+        ButtonArchive.BackColor = Color.DodgerBlue
+        ButtonOK.BackColor = Color.DodgerBlue
+    End Sub
 
 End Class
