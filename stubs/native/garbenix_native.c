@@ -115,13 +115,17 @@ uint32_t DwmGetWindowAttribute(void *hwnd, uint32_t attr, RECT *r, uint32_t cb)
         (int (*)(void *, unsigned long, unsigned long, int, int, int *, int *, unsigned long *))dlsym(x, "XTranslateCoordinates");
     unsigned long w = (unsigned long)hwnd, root, child;
     int gx, gy, sx, sy;
-    unsigned width, height, bw, depth;
+    unsigned width, height, bw, depth, rw, rh;
     xfailed = 0;
     void *old = seh((void *)onXError);
-    int ok = geom(dpy, w, &root, &gx, &gy, &width, &height, &bw, &depth) && trans(dpy, w, root, 0, 0, &sx, &sy, &child);
+    int ok = geom(dpy, w, &root, &gx, &gy, &width, &height, &bw, &depth) && trans(dpy, w, root, 0, 0, &sx, &sy, &child) &&
+             geom(dpy, root, &root, &gx, &gy, &rw, &rh, &bw, &depth);
     seh(old);
     if (!ok || xfailed) return 0x80004005u;
-    r->left = sx; r->top = sy; r->right = sx + (int)width; r->bottom = sy + (int)height;
+    /* Clipped to the screen: X can't copy pixels from outside it. */
+    r->left = sx < 0 ? 0 : sx; r->top = sy < 0 ? 0 : sy;
+    r->right = sx + (int)width > (int)rw ? (int)rw : sx + (int)width;
+    r->bottom = sy + (int)height > (int)rh ? (int)rh : sy + (int)height;
     return 0;
 }
 
@@ -154,5 +158,15 @@ uint32_t GetIpNetTable(uint8_t *table, uint32_t *size, int order)
     return 0;
 }
 
-/* user32: no Win32 window messages exist here; nothing is delivered. */
-long long SendMessageA(long long hwnd, long long msg, long long wparam, void *lparam) { return 0; }
+/* user32: no Win32 window messages exist here; only the monitor power command (WM_SYSCOMMAND,
+   SC_MONITORPOWER, 2 = off) is carried out, as the X server's screen saver; input ends it. */
+long long SendMessageA(long long hwnd, long long msg, long long wparam, void *lparam)
+{
+    void *x, *dpy;
+    if (msg != 0x112 || wparam != 0xF170 || (intptr_t)lparam != 2 || !(x = dlopen("libX11.so.6", RTLD_NOW))) return 0;
+    if ((dpy = ((void *(*)(const char *))dlsym(x, "XOpenDisplay"))(NULL))) {
+        ((int (*)(void *, int))dlsym(x, "XForceScreenSaver"))(dpy, 1);
+        ((int (*)(void *))dlsym(x, "XCloseDisplay"))(dpy);
+    }
+    return 0;
+}
