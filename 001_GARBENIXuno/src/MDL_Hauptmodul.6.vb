@@ -620,16 +620,53 @@ Partial Module MDL_Hauptmodul
     End Sub
 
 #End Region
+    ''' <summary>
+    ''' Posts the live values (the web server's JSON) with the app login to APP_URL and returns the
+    ''' server's command (OK, GOEAUTO, GOEOFF, GOEON). A failure is counted in BOPVAPPERRORS.
+    ''' </summary>
     Public Function UploadAppData() As String
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        ' The app is on once uno_config.txt gives a password of 10 or more characters; the login is the hardware id.
+        My.Settings.APPActive = My.Settings.APPPassword.Length >= 10
+        If Not My.Settings.APPActive Then Return "OK"
+        My.Settings.APPUsername = HardwareID
+        Try
+            Using Client As New WebClientWithTimeout
+                Client.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
+                Return Client.UploadString(APP_URL, "user=" & Uri.EscapeDataString(My.Settings.APPUsername) & "&password=" & Uri.EscapeDataString(My.Settings.APPPassword) & "&data=" & Uri.EscapeDataString(ErstelleJSONFuerWebserver())).Trim
+            End Using
+        Catch ex As Exception
+            BOPVAPPERRORS += 1
+            Return "ERROR: " & ex.Message
+        End Try
     End Function
 
+    ''' <summary>
+    ''' e.Argument is the host number 2..254. A host that answers the ping is named, and its reply is
+    ''' the payload; the detailed search waits longer for slow devices.
+    ''' </summary>
     Public Sub DeviceListWorkers_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        Dim Host As Integer = e.Argument
+        Dim IP As String = threeblocks & Host.ToString
+        Dim Antwort As Net.NetworkInformation.PingReply
+        Try
+            Antwort = New Net.NetworkInformation.Ping().Send(IP, If(GlobalDeepSearch, 3000, 1000))
+        Catch
+            Exit Sub
+        End Try
+        If Antwort.Status <> Net.NetworkInformation.IPStatus.Success Then Exit Sub
+        Dim Name As String = IP
+        Try
+            Name = Net.Dns.GetHostEntry(IP).HostName
+        Catch
+        End Try
+        IPDeviceList(Host).Response = "Reply: " & Antwort.RoundtripTime.ToString & " ms"
+        ' A host name marks the slot as found, so it is set last.
+        If Name = IP Then IPDeviceList(Host).HostName = "unknown" Else IPDeviceList(Host).HostName = Name
     End Sub
 
     Public Sub DeviceListWorkers_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        Throw New NotImplementedException("MDL_Hauptmodul")
+        DeviceIPCounter += 1
+        If FRM_DeviceExplorer.Visible Then FRM_DeviceExplorer.Fortschritt()
     End Sub
 
 End Module
