@@ -32,10 +32,9 @@ Public Class FRM_Logfile
         ' The config entry always comes first, so with no log files the last entry, which Load
         ' opens, is the config.
         ListBox1.Items.Add("uno_config.txt")
-        For Each foundFile As String In My.Computer.FileSystem.GetFiles("c:/BOPVuno", FileIO.SearchOption.SearchTopLevelOnly, "*log.txt")
-            ' Remove(0, 11) strips the 11-character folder prefix, so the list holds bare file
-            ' names that later get "c:/BOPVuno/" prepended again.
-            Me.ListBox1.Items.Add(foundFile.Remove(0, 11))
+        For Each foundFile As String In My.Computer.FileSystem.GetFiles("c:/BOPVuno", FileIO.SearchOption.SearchTopLevelOnly, "*log.txt", "*Log.txt")
+            ' The list holds bare file names that later get "c:/BOPVuno/" prepended again.
+            Me.ListBox1.Items.Add(System.IO.Path.GetFileName(foundFile))
         Next
     End Sub
 

@@ -11,10 +11,7 @@ Partial Module MDL_Hauptmodul
     Public Sub Screenshot(meForm As Form)
         Warte(0.5)
 
-        FormDrawToBitmap(meForm)
-        ' The bitmap travels through the clipboard and replaces whatever the user had copied
-        ' there. Clipboard access needs an STA thread.
-        Dim img As Image = Clipboard.GetImage()
+        Dim img As Image = FormDrawToBitmap(meForm)
 
         ' The file name comes from the form caption. Capturing the same form again overwrites the
         ' earlier file.
@@ -78,7 +75,7 @@ Partial Module MDL_Hauptmodul
         Throw New ArgumentOutOfRangeException(String.Format("'{0}' not supported", mimeType))
     End Function
 
-    Public Sub FormDrawToBitmap(form As Form)
+    Public Function FormDrawToBitmap(form As Form) As Image
         ' The extended frame bounds exclude the invisible resize border and are in screen
         ' coordinates, which CopyFromScreen expects.
         Dim sm_size As Rectangle = GetFormSize_DWMWA_EXTENDED_FRAME_BOUNDS(form)
@@ -90,10 +87,10 @@ Partial Module MDL_Hauptmodul
                 g.CopyFromScreen(sm_size.X, sm_size.Y, 0, 0, bmp.Size)
             End Using
 
-            Clipboard.SetImage(bmp)
+            Return CType(bmp.Clone, Image)
         End Using
 
-    End Sub
+    End Function
 
     Public Function RECT_ToRectangle(rect As RECT) As Rectangle
         ' For example, Left 100, Top 50, Right 900 and Bottom 650 give an 800x600 rectangle at
