@@ -1,0 +1,141 @@
+Imports System.IO
+Imports System.Threading
+Imports UnoMy = GARBENIX.uno.My
+
+Public Class StatusTests
+
+    Public Sub New()
+        CDrive.Neu()
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        IstDemo = True
+        UnoMy.Settings.Language = 0
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds, at most 10 s.</summary>
+    Friend Shared Sub WarteBis(bedingung As Func(Of Boolean))
+        Dim ende = Now.AddSeconds(10)
+        Do Until bedingung() OrElse Now > ende
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Assert.True(bedingung())
+    End Sub
+
+    <Fact>
+    Public Sub StatusScreenShowsStatisticsAndTrial()
+        ModbusSekundenGesamt = 45 : ModbusCounter = 30 : ModbusCommErrors = 3 : GlobalBatStand = 80
+        Dim f As New FRM_Status
+        f.Show()
+        Assert.Equal(FormatNumber(1.5, 1) & " seconds", f.Label_ModbusSynctime.Text)
+        Assert.Equal("3", f.Label_MBCOMM_Errors.Text)
+        Assert.Equal("80%", f.Label_Batteriestand.Text)
+        Assert.StartsWith("TRIAL / ", f.Label_License.Text)
+        Assert.True(f.LabelFactoryReset.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub WrongLicenceCodeKeepsDemo()
+        UnoMy.Settings.License = ""
+        Dim f As New FRM_Status
+        f.Show()
+        Using d As New DialogCatcher(DialogResult.OK)
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Label_LizenzcodeKlickbar, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        End Using
+        Assert.True(IstDemo)
+        Assert.Equal("The license code is wrong.", UnoMy.MyProject.Forms.FRM_Message.Label_Message.Text)
+        Assert.StartsWith("TRIAL / ", f.Label_License.Text)
+        UnoMy.Settings.License = ""
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StandbySwitchesMonitorOffAndCloses()
+        Dim f As New FRM_Status
+        f.Show()
+        f.ButtonSTANDBY.PerformClick()
+        Assert.False(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub SupportOpensRemoteHelpPage()
+        ' Mono runs the page as a program when that path exists (its xdg-open fallback never starts).
+        Directory.CreateDirectory("https:")
+        File.WriteAllText("https:/www.pv-status.example", "#!/bin/sh" & vbLf & "touch geoeffnet" & vbLf)
+        Process.Start("chmod", "+x https:/www.pv-status.example").WaitForExit()
+        Dim f As New FRM_Status
+        f.Show()
+        f.Button_Fernwartung.PerformClick()
+        WarteBis(Function() File.Exists("geoeffnet"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LogViewerListsLogsAndSavesConfigForLoadConfig()
+        ErstelleNeueConfigDatei()
+        File.WriteAllText(CDrive.Datei("2025_1_EventLog.txt"), "01.01.2025 | new logfile")
+        Dim f As New FRM_Logfile
+        f.Show()
+        Assert.Equal({"uno_config.txt", "2025_1_EventLog.txt"}, f.ListBox1.Items.Cast(Of String))
+        Assert.Equal("01.01.2025 | new logfile", f.RichTextBox1.Text.Trim)
+        f.ListBox1.SelectedIndex = 0
+        f.RichTextBox1.Text = f.RichTextBox1.Text.Replace("//SCREENSHOTEMAIL=", "SCREENSHOTEMAIL=")
+        f.ButtonSaveLog.PerformClick()
+        UnoMy.Settings.ScreenShotEmail = ""
+        LoadConfig()
+        Assert.Equal("yourmail@mail.com", UnoMy.Settings.ScreenShotEmail)
+        UnoMy.Settings.ScreenShotEmail = ""
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DeviceSearchListsLoopbackHosts()
+        Initialize_DeviceListWorkers()
+        ' Only hosts 254..252: the search then stays inside 127.0.0.x and short.
+        DeviceListWorkers.RemoveRange(3, DeviceListWorkers.Count - 3)
+        LokaleWebServeradresse = "127.0.0.1"
+        Dim f = UnoMy.MyProject.Forms.FRM_DeviceExplorer
+        f.Show()
+        Using d As New DialogCatcher
+            f.Button_StarteSuche.PerformClick()
+        End Using
+        WarteBis(Function() DeviceIPCounter = 3)
+        Assert.Equal("searching 3/254", f.Label_Count.Text)
+        f.DevicelistAktualisieren(1)
+        Assert.Equal(3, f.ListView_Devices.Items.Count)
+        Dim zeile = f.ListView_Devices.Items(0).SubItems
+        Assert.Equal("127.0.0.252", zeile(0).Text)
+        Assert.Equal("unknown", zeile(1).Text)
+        Assert.StartsWith("Reply: ", zeile(3).Text)
+        DeviceListWorkers.Clear()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ScreenshotIsSavedButNotMailedInDemo()
+        ErstelleNeueConfigDatei()
+        UnoMy.Settings.ScreenShotEmail = "me@example.com"
+        Dim f As New FRM_Logfile
+        f.Show()
+        f.SendScreenshotToXxxyourmailcomToolStripMenuItem.PerformClick()
+        Assert.True(File.Exists(CDrive.Datei("screenshots/Logfile.jpg")))
+        Assert.Contains("not sent to me@example.com (Trial Version)", UnoMy.MyProject.Forms.FRM_Message.Label_Message.Text)
+        UnoMy.Settings.ScreenShotEmail = ""
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableUpdateServerLeavesProgramRunning()
+        File.WriteAllText(CDrive.Datei("BOPVUNOversion.txt"), "old")
+        Dim vorher = Net.WebRequest.DefaultWebProxy
+        ' A proxy on a closed loopback port: the update host is never looked up.
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+        Using d As New DialogCatcher
+            PruefeAufUpdate()
+            Assert.Empty(d.Texts)
+        End Using
+        Net.WebRequest.DefaultWebProxy = vorher
+        Assert.False(UpdateIstVerfuegbar)
+        Assert.False(File.Exists(CDrive.Datei("BOPVUNOversion.txt")))
+    End Sub
+End Class
