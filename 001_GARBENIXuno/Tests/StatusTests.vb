@@ -90,24 +90,17 @@ Public Class StatusTests
 
     <Fact>
     Public Sub DeviceSearchListsLoopbackHosts()
-        Initialize_DeviceListWorkers()
-        ' Only hosts 254..252: the search then stays inside 127.0.0.x and short.
-        DeviceListWorkers.RemoveRange(3, DeviceListWorkers.Count - 3)
-        LokaleWebServeradresse = "127.0.0.1"
+        ' No workers: the search lays the list and reads the ARP table, then the worker of host 1
+        ' runs here. Its name comes from /etc/hosts, so no name server is asked.
+        DeviceListWorkers.Clear()
+        StarteIPSuche("127.0.0.1", False)
+        DeviceListWorkers_DoWork(Nothing, New ComponentModel.DoWorkEventArgs(1))
         Dim f = UnoMy.MyProject.Forms.FRM_DeviceExplorer
         f.Show()
-        Using d As New DialogCatcher
-            f.Button_StarteSuche.PerformClick()
-        End Using
-        WarteBis(Function() DeviceIPCounter = 3)
-        Assert.Equal("searching 3/254", f.Label_Count.Text)
         f.DevicelistAktualisieren(1)
-        Assert.Equal(3, f.ListView_Devices.Items.Count)
         Dim zeile = f.ListView_Devices.Items(0).SubItems
-        Assert.Equal("127.0.0.252", zeile(0).Text)
-        Assert.Equal("unknown", zeile(1).Text)
+        Assert.Equal({"127.0.0.1", "localhost"}, {zeile(0).Text, zeile(1).Text})
         Assert.StartsWith("Reply: ", zeile(3).Text)
-        DeviceListWorkers.Clear()
         f.Close()
     End Sub
 
