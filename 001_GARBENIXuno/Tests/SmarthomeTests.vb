@@ -140,10 +140,10 @@ Public Class SmarthomeTests
             Assert.EndsWith("No. 3", f.Label_EditTitle.Text)
             Assert.Equal({s.Adresse, "2", "Bath"}, {f.TextboxBTN_IPHTTP.Text, f.ComboBoxDEVCHANNEL.Text, f.TextboxBTN_Name.Text})
             Assert.Equal(1, f.ComboBox_WebserverID.SelectedIndex)
-            Dim Meldung = Global.GARBENIX.uno.My.MyProject.Forms.FRM_Message
             Using d As New DialogCatcher
                 f.Button_ShellyTest.PerformClick()
             End Using
+            Dim Meldung = Global.GARBENIX.uno.My.MyProject.Forms.FRM_Message
             Assert.Equal("{""id"":""shellyplus1-a8032ab1""}", Meldung.Label_Message.Text)
 
             f.ComboBoxDEVTYPE.SelectedIndex = 0

@@ -3,4 +3,4 @@
 # so that its serial port opens the stand-in's pseudo-terminal.
 here="$(cd "$(dirname "$0")" && pwd)"
 mkdir -p "${1:-.}" && cd "${1:-.}"
-LD_PRELOAD="$here/bin/Debug/net48/libptyserial.so" exec mono "$here/../../002_GARBENIXminiconfig/src/bin/Debug/net48/GARBENIXminiconfig.exe"
+FONTCONFIG_FILE="$here/../fonts.conf" LD_PRELOAD="$here/bin/Debug/net48/libptyserial.so" exec mono "$here/../../002_GARBENIXminiconfig/src/bin/Debug/net48/GARBENIXminiconfig.exe"
