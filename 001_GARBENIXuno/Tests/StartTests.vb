@@ -28,4 +28,15 @@ Public Class StartTests
         Assert.Equal(Now.ToString("HH:mm"), f.Label_Time.Text)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub LoadConfig_uebernimmt_Schluessel_und_laesst_auskommentierte_aus()
+        IO.File.WriteAllLines(CDrive.Datei("uno_config.txt"), {"LCDBrightness=70", "SMOOTHLOGS=0", "NOBEEP=1", "UseKiosk=0", "//SCREENSHOTEMAIL=ich@example.com", "ModbusPort=abc"})
+        UseKiosk = 1
+        LoadConfig()
+        Assert.Equal({70, 0, 502}, {S.MaxLCDBrightness, S.LogsGlaetten, S.ModbusPort})
+        Assert.True(S.NOBEEP)
+        Assert.Equal(0, UseKiosk)
+        Assert.Equal("", S.ScreenShotEmail)
+    End Sub
 End Class
