@@ -6,7 +6,7 @@ dotnet build GARBENIX.slnx -nologo -v q
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 rm -f TestResults.xml
 status=0
-xvfb-run -a -s "-screen 0 1280x800x24" env FONTCONFIG_FILE="$PWD/stubs/fonts.conf" LD_PRELOAD="$PWD/stubs/serial/bin/Debug/net48/libptyserial.so" mono "$runner" \
+timeout 1800 xvfb-run -a -s "-screen 0 1280x800x24" env FONTCONFIG_FILE="$PWD/stubs/fonts.conf" LD_PRELOAD="$PWD/stubs/serial/bin/Debug/net48/libptyserial.so" mono "$runner" \
     002_GARBENIXminiconfig/Tests/bin/Debug/net48/GARBENIXminiconfig.Tests.dll \
     $(ls 001_GARBENIXuno/Tests/bin/Debug/net48/GARBENIXuno.Tests.dll 2>/dev/null) \
     -parallel none -noshadow -xml TestResults.xml || status=$?
