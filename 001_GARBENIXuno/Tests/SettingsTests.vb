@@ -127,7 +127,7 @@ Public Class SettingsTests
         LadeModbusPreset("OWN MODBUS DEFINITION")
         S.Datenquelle = 4
         Dim f = Zeige()
-        Using geraet As New ModbusLoopback, uhr As New Timer With {.Interval = 50}
+        Using geraet As New Geraet("reg 1 40000 i32 4321"), uhr As New Timer With {.Interval = 50}
             AddHandler uhr.Tick, Sub()
                                      For Each editor In Application.OpenForms.OfType(Of FRM_ModbusPreset)().ToList()
                                          uhr.Stop()
@@ -137,14 +137,14 @@ Public Class SettingsTests
                                  End Sub
             uhr.Start()
             f.Button_ModbusConfig.PerformClick()
-            S.ModbusPort = geraet.Port
+            S.ModbusPort = geraet.ModbusPort
             f.TextBoxINVIP1.Text = "127.0.0.1"
             f.NumericUpDownMB1.Value = 1
             Global_TempInputPower(2) = 0
             Global_TempInputPower(3) = 0
             f.ButtonTESTINVERTER.PerformClick()
             Assert.Equal("DC: 4,321 kW", f.Label_TestStatus.Text)
-            Assert.Contains(40000, geraet.Register)
+            Assert.Contains("modbus unit 1 read 40000", geraet.Log())
         End Using
         LadeModbusPreset("OWN MODBUS DEFINITION")
         Assert.Equal(40000, UniversalInverterModbus(1).REG_DC)
@@ -247,45 +247,4 @@ Public Class SettingsTests
         Next
         f.Close()
     End Sub
-
-    ''' <summary>
-    ''' Stands in for a Modbus TCP inverter on 127.0.0.1: answers each register read with 0 and
-    ''' then 4321 per further register, and keeps the registers asked for.
-    ''' </summary>
-    Private Class ModbusLoopback
-        Implements IDisposable
-        Public ReadOnly Register As New List(Of Integer)
-        Public ReadOnly Port As Integer
-        Private ReadOnly Lauscher As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-
-        Public Sub New()
-            Lauscher.Start()
-            Port = CType(Lauscher.LocalEndpoint, Net.IPEndPoint).Port
-            Dim t As New Threading.Thread(AddressOf Bediene) With {.IsBackground = True}
-            t.Start()
-        End Sub
-
-        Private Sub Bediene()
-            Try
-                Do
-                    Using c = Lauscher.AcceptTcpClient(), s = c.GetStream()
-                        Dim a(11) As Byte
-                        Do While s.Read(a, 0, 12) = 12
-                            Register.Add(a(8) * 256 + a(9))
-                            Dim antwort As New List(Of Byte) From {a(0), a(1), 0, 0, 0, CByte(3 + 2 * a(11)), a(6), 3, CByte(2 * a(11)), 0, 0}
-                            For i = 2 To a(11)
-                                antwort.AddRange(New Byte() {&H10, &HE1})
-                            Next
-                            s.Write(antwort.ToArray(), 0, antwort.Count)
-                        Loop
-                    End Using
-                Loop
-            Catch
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Lauscher.Stop()
-        End Sub
-    End Class
 End Class
