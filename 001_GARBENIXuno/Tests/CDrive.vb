@@ -3,16 +3,6 @@
 ''' as the program's C: drive by stubs/cdrive.sh, made the current folder.
 ''' </summary>
 Public Module CDrive
-    Public ReadOnly RepoRoot As String = FindeRepo()
-
-    Private Function FindeRepo() As String
-        Dim d = IO.Path.GetDirectoryName(GetType(CDrive).Assembly.Location)
-        Do Until IO.File.Exists(IO.Path.Combine(d, "stubs", "cdrive.sh"))
-            d = IO.Path.GetDirectoryName(d)
-        Loop
-        Return d
-    End Function
-
     Public Function Neu() As String
         GARBENIX.uno.My.MySettings.Default.Reset()
         Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "garbenix-test-" & Guid.NewGuid().ToString("N"))

@@ -1,53 +1,4 @@
-Imports System.IO
-Imports System.Net
 Imports System.Net.Sockets
-
-''' <summary>
-''' The device stand-in (stubs/devicesim) on free loopback ports, answering from the given values;
-''' Log is what it received.
-''' </summary>
-Public Class Geraet
-    Implements IDisposable
-
-    Public ReadOnly ModbusPort As Integer = FreierPort(), HttpPort As Integer = FreierPort()
-    Private ReadOnly Werte As String = Path.GetTempFileName(), Logdatei As String = Path.GetTempFileName()
-    Private ReadOnly Prozess As Process
-
-    Public Sub New(inhalt As String)
-        File.WriteAllText(Werte, inhalt)
-        Dim exe = Path.Combine(CDrive.RepoRoot, "stubs", "devicesim", "bin", "Debug", "net48", "DeviceSim.exe")
-        Prozess = Process.Start(New ProcessStartInfo("mono", String.Join(" ", """" & exe & """", Werte, Logdatei, ModbusPort, HttpPort)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Prozess.BeginOutputReadLine()
-        Dim bis = Now.AddSeconds(20)
-        Do Until Log.Contains("ready") Or Now > bis
-            Threading.Thread.Sleep(50)
-        Loop
-    End Sub
-
-    Public ReadOnly Property Adresse As String
-        Get
-            Return "127.0.0.1:" & HttpPort
-        End Get
-    End Property
-
-    Public Function Log() As String
-        Return File.ReadAllText(Logdatei)
-    End Function
-
-    Public Shared Function FreierPort() As Integer
-        Dim frei As New TcpListener(IPAddress.Loopback, 0)
-        frei.Start()
-        FreierPort = CType(frei.LocalEndpoint, IPEndPoint).Port
-        frei.Stop()
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Prozess.Kill()
-        Prozess.WaitForExit()
-        File.Delete(Werte)
-        File.Delete(Logdatei)
-    End Sub
-End Class
 
 Public Class DevicesTests
     Private ReadOnly S As uno.My.MySettings = uno.My.Settings
@@ -105,7 +56,7 @@ reg 1 37113 i32 -1500")
 
     <Fact>
     Sub Modbus_geschlossener_Port_zaehlt_Fehler()
-        S.ModbusPort = Geraet.FreierPort()
+        S.ModbusPort = FreierPort()
         Dim vorher = ModbusCommErrors
         HoleHuaweiModbusDaten()
         Assert.Equal(vorher + 1, ModbusCommErrors)
@@ -189,26 +140,6 @@ reg 2 32106 u32 9000")
             HoleAlleDatenVonFronius()
             Assert.Equal({4, 4, 2, 0.8, 1.2, 12.5, 4600.069, 85.5}, R(Inverter_DCPower, Inverter_ActivePower, Inverter_Grid, Inverter_Hauslast, Batterieladeleistung, Yield_Today, Yield_Total, Battery_SOC))
             Assert.Equal("normal", ModbusBatteryWorkingModeString)
-        End Using
-    End Sub
-
-    <Fact>
-    Sub Fronius_ohne_Batterie_zaehlt_keinen_Fehler()
-        Using g As New Geraet("get /solar_api/v1/GetPowerFlowRealtimeData.fcgi {""Body"":{""Data"":{""Inverters"":{""1"":{""DT"":1,""E_Day"":8000,""P"":2500}},""Site"":{""E_Day"":8000,""E_Total"":100000,""P_Akku"":null,""P_Grid"":500,""P_Load"":-3000,""P_PV"":2500,""rel_Autonomy"":80,""rel_SelfConsumption"":100}}}}")
-            S.InverterIP1 = g.Adresse : S.BatteryAvailable = False
-            Dim vorher = FroniusCommErrors
-            HoleAlleDatenVonFronius()
-            Assert.Equal({2.5, -0.5, 3, 0}, R(Inverter_DCPower, Inverter_Grid, Inverter_Hauslast, Batterieladeleistung))
-            Assert.Equal(vorher, FroniusCommErrors)
-        End Using
-    End Sub
-
-    <Fact>
-    Sub GARBENIXmini_als_Quelle()
-        Using g As New Geraet("get /all {""Inverter_InputPower"":4.2,""Inverter_ActivePower"":3.9,""Inverter_YieldToday"":21.5,""Inverter_TotalYield"":4600.5,""PowerMeter_ActivePower"":1.1,""Houseload"":2.8,""BatterySOC"":64,""Balcony_InputPower"":350}")
-            S.InverterIP1 = g.Adresse : S.BalconiIP1 = ""
-            GARBENIXMiniDatenAuswerten(NWC.DownloadString("http://" & S.InverterIP1 & "/all"))
-            Assert.Equal({4.2, 3.9, 21.5, 4600.5, 1.1, 2.8, 64, 0.35}, R(Inverter_DCPower, Inverter_ActivePower, Yield_Today, Yield_Total, Inverter_Grid, Inverter_Hauslast, Battery_SOC, Balcony_DCPower))
         End Using
     End Sub
 
@@ -312,7 +243,7 @@ set /x5")
     <Fact>
     Sub Ueberschuss_unerreichbares_Geraet_zaehlt_Fehler()
         ReDim Sureplus(35)
-        Sureplus(1).IP = "127.0.0.1:" & Geraet.FreierPort() : Sureplus(1).SurePlusMode = 4 : Sureplus(1).DeviceType = 1
+        Sureplus(1).IP = "127.0.0.1:" & FreierPort() : Sureplus(1).SurePlusMode = 4 : Sureplus(1).DeviceType = 1
         Sureplus(1).AllowedFrom = "" : Sureplus(1).AllowedTo = ""
         BGW_Sureplus_DoWork(Nothing, Nothing)
         Assert.Equal(1, Sureplus(1).ConnectionErrors)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The main window in demo mode: each job through its controls and timers.
 ''' </summary>
@@ -28,11 +26,6 @@ Public Class HauptformTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Raises an event through the control's or timer's own On... method.</summary>
-    Private Shared Sub Ereignis(ziel As Object, name As String, Optional e As EventArgs = Nothing)
-        ziel.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ziel, {If(e, EventArgs.Empty)})
-    End Sub
-
     Private Shared Function Maus(x As Integer, y As Integer) As MouseEventArgs
         Return New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
     End Function
@@ -52,7 +45,7 @@ Public Class HauptformTests
     <Fact>
     Public Sub Kacheln_folgen_dem_Takt_und_wechseln_die_Ansicht()
         Zeige()
-        Ereignis(F.Timer_Werte, "Tick")
+        Ausloesen(F.Timer_Werte, "OnTick")
         Assert.Equal(FormatNumber(1.223, 3), F.ButtonDC.Text)
         F.ButtonDC.PerformClick()
         F.ButtonBatt.PerformClick()
@@ -67,9 +60,9 @@ Public Class HauptformTests
         S.GOE_MANUAL_SWITCH_OVERRIDE = 2
         Zeige()
         F.ShowButton_GOE()
-        Ereignis(F.ButtonGOE, "MouseDown", Maus(5, 5))
+        Ausloesen(F.ButtonGOE, "OnMouseDown", Maus(5, 5))
         Assert.Equal(Color.DarkSlateGray, F.ButtonGOE.BackColor)
-        Ereignis(F.ButtonGOE, "MouseUp", Maus(5, 5))
+        Ausloesen(F.ButtonGOE, "OnMouseUp", Maus(5, 5))
         Assert.Equal(Color.MediumSeaGreen, F.ButtonGOE.BackColor)
         Dim Bild As New Bitmap(F.ButtonStatus.Width, F.ButtonStatus.Height)
         F.ButtonStatus.DrawToBitmap(Bild, New Rectangle(Point.Empty, Bild.Size))
@@ -80,18 +73,18 @@ Public Class HauptformTests
     Public Sub Mitte_rechts_wechselt_die_Ansicht_und_die_Pfeile_laufen()
         Zeige()
         Assert.True(F.Panel_Sureplus.Visible)
-        Ereignis(F.Label_SP, "Click")
+        Ausloesen(F.Label_SP, "OnClick")
         Assert.True(F.Panel_Grafik.Visible And Not F.Panel_Sureplus.Visible)
         Dim Start As Integer = F.Pfeil_DC_HOUSE.Left
-        Ereignis(F.Timer_Aktualisierung, "Tick")
+        Ausloesen(F.Timer_Aktualisierung, "OnTick")
         Assert.Equal(Start + 10, F.Pfeil_DC_HOUSE.Left)
-        Ereignis(F.Pfeil_DC_HOUSE, "Click")
+        Ausloesen(F.Pfeil_DC_HOUSE, "OnClick")
         Assert.True(F.Panel_Leistungsbalken.Visible And Not F.Panel_Grafik.Visible)
     End Sub
 
     <Fact>
     Public Sub Wallboxfeld_schaltet_wie_die_App()
-        Using Box As New LoopbackHttp
+        Using Box As New Geraet("get /api/set {}")
             S.GOE_DATASOURCE = 1 : S.GOE_IP = Box.Adresse : S.GOE_MAXAMPERE = 16 : S.GOE_LIMITTO1Phase = False : S.GOE_FRC = False : S.GOE_MANUAL_SWITCH_OVERRIDE = 0
             Zeige()
             F.ButtonGOE.PerformClick()
@@ -100,14 +93,14 @@ Public Class HauptformTests
             Assert.Equal(Color.Gray, F.ButtonGOE.BackColor)
             F.Button_Goe_on.PerformClick()
             For Each Pfeil In {F.PfeilGOEAmpUp, F.PfeilGOEAmpDown, F.PfeilGOEPhasesDown}
-                Ereignis(Pfeil, "Click")
+                Ausloesen(Pfeil, "OnClick")
             Next
             Assert.Equal({"15 Ampere", "1 Phase"}, {F.Label_Goe_Amps.Text, F.Label_Goe_Phases.Text})
             Assert.Equal({"/api/set?frc=1", "/api/set?psm=2&amp=16&frc=0", "/api/set?psm=2&amp=16&frc=0", "/api/set?psm=2&amp=15&frc=0", "/api/set?psm=1&amp=15&frc=0"}, Box.Anfragen)
             BOPVAPPDATA = "GOEAUTO"
             BGW_BOPVAPP_RunWorkerCompleted(Nothing, Nothing)
             Assert.Equal({0, Color.DodgerBlue.ToArgb}, {S.GOE_MANUAL_SWITCH_OVERRIDE, F.ButtonGOE.BackColor.ToArgb})
-            Ereignis(F.PictureBox_Back, "Click")
+            Ausloesen(F.PictureBox_Back, "OnClick")
             Assert.False(F.Panel_Goe.Visible)
         End Using
     End Sub
@@ -116,8 +109,8 @@ Public Class HauptformTests
     Public Sub Fenster_wandert_mit_dem_Titel_und_merkt_sich_den_Platz()
         S.FensterModus = True : S.FensterLeft = 20 : S.FensterTop = 30
         Zeige()
-        Ereignis(F.Label_Titel, "MouseDown", Maus(10, 10))
-        Ereignis(F.Label_Titel, "MouseMove", Maus(15, 12))
+        Ausloesen(F.Label_Titel, "OnMouseDown", Maus(10, 10))
+        Ausloesen(F.Label_Titel, "OnMouseMove", Maus(15, 12))
         F.Close()
         S.Reload()
         Assert.Equal({25, 32}, {S.FensterLeft, S.FensterTop})
@@ -128,8 +121,8 @@ Public Class HauptformTests
         Zeige()
         S.Language = 1
         F.Timer_SpracheNachSettings.Enabled = True
-        Ereignis(F.Timer_SpracheNachSettings, "Tick")
-        Ereignis(F.Timer_Werte, "Tick")
+        Ausloesen(F.Timer_SpracheNachSettings, "OnTick")
+        Ausloesen(F.Timer_Werte, "OnTick")
         Assert.Equal({"Einstellungen", "DC Leistung"}, {F.ButtonSettings.Text, F.ButtonDC.Tag})
         Assert.False(F.Timer_SpracheNachSettings.Enabled)
         Assert.Same(F.ContextMenuStrip_EPEX, F.ButtonGrid.ContextMenuStrip)
@@ -149,9 +142,9 @@ Public Class HauptformTests
         Kiosk.Show()
         Application.DoEvents()
         ' The kiosk refreshes at slot 1 of Zehnertimer, before the tick moves the demo values on.
-        Ereignis(F.Timer_Werte, "Tick")
+        Ausloesen(F.Timer_Werte, "OnTick")
         Zehnertimer = 0
-        Ereignis(F.Timer_Werte, "Tick")
+        Ausloesen(F.Timer_Werte, "OnTick")
         Assert.Equal(FormatNumber(1.223, 3) & " kW", Kiosk.Label_ErtragMonatWert.Text)
     End Sub
 

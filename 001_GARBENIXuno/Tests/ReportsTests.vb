@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class ReportsTests
     Implements IDisposable
 
@@ -59,10 +57,6 @@ Public Class ReportsTests
         Dim x As Integer = If(Zoom, CInt(m / 0.762) - 455, CInt(m / 1.25) - 1) + 100
         Return Enumerable.Range(0, f.ZeichenFlaeche.Height).Any(Function(y) f.ZeichenFlaeche.GetPixel(x, y).ToArgb = c.ToArgb)
     End Function
-
-    Private Shared Sub Ausloesen(c As Control, Ereignis As String, e As EventArgs)
-        GetType(Control).GetMethod(Ereignis, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
 
     <Fact>
     Public Sub OeffnetMitHeute()

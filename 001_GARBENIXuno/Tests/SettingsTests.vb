@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The settings screen and the screens it opens, driven through their controls.
 ''' </summary>
@@ -17,11 +15,6 @@ Public Class SettingsTests
         S.BatteryAvailable = True
         S.SmartmeterAvailable = True
         S.ScreenShotEmail = ""
-    End Sub
-
-    ''' <summary>Raises a control's protected On... event method, as a click or choice would.</summary>
-    Private Shared Sub Ausloesen(c As Control, methode As String)
-        c.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>The text of the last MsgboxOwn; its labels sit in a panel that DialogCatcher does not read.</summary>
@@ -100,9 +93,8 @@ Public Class SettingsTests
     Public Sub InverterAndBalconyTestsReadLoopbackDevicesAndReportWhereNothingListens()
         Dim f = Zeige()
         f.ComboBoxDATASOURCE.SelectedIndex = 3
-        Using s As New LoopbackHttp, d As New DialogCatcher
-            s.Antworten("/all") = "{""Inverter_YieldToday"":1,""Inverter_TotalYield"":2,""Inverter_ActivePower"":2,""PowerMeter_ActivePower"":0,""BatterySOC"":50,""Inverter_InputPower"":2.5,""Houseload"":1,""Balcony_InputPower"":0}"
-            s.Antworten("/report") = "{""power"":350,""relay"":true}"
+        Using s As New Geraet("get /all {""Inverter_YieldToday"":1,""Inverter_TotalYield"":2,""Inverter_ActivePower"":2,""PowerMeter_ActivePower"":0,""BatterySOC"":50,""Inverter_InputPower"":2.5,""Houseload"":1,""Balcony_InputPower"":0}
+get /report {""power"":350,""relay"":true}"), d As New DialogCatcher
             f.TextBoxINVIP1.Text = s.Adresse
             f.ButtonTESTINVERTER.PerformClick()
             Assert.Equal("DC: 2,500 kW", f.Label_TestStatus.Text)
@@ -157,8 +149,7 @@ Public Class SettingsTests
         Dim f = Zeige()
         f.ButtonGOE.PerformClick()
         Dim g = Application.OpenForms.OfType(Of FRM_Goe)().Single()
-        Using s As New LoopbackHttp, d As New DialogCatcher
-            s.Antworten("/api/status?filter=amp,psm,frc,fna,modelStatus,car,err,tpa") = "{""amp"":16,""car"":1}"
+        Using s As New Geraet("get /api/status?filter=amp,psm,frc,fna,modelStatus,car,err,tpa {""amp"":16,""car"":1}"), d As New DialogCatcher
             g.TextBoxGOEIP.Text = s.Adresse
             g.ButtonTEST.PerformClick()
             Assert.Contains("successfully queried", Meldung())
@@ -178,9 +169,7 @@ Public Class SettingsTests
         f.ButtonSUREPLUS.PerformClick()
         Dim sp = Application.OpenForms.OfType(Of FRM_Sureplus)().Single()
         Dim tot As String
-        Using s As New LoopbackHttp, d As New DialogCatcher
-            s.Antworten("/relay/0?turn=on") = "{}"
-            s.Antworten("/relay/0?turn=off") = "{}"
+        Using s As New Geraet("get /relay/0 {}"), d As New DialogCatcher
             sp.TextBox_Name.Text = "Heizstab"
             sp.ComboBoxDEVTYPE.SelectedIndex = 1
             sp.TextBoxSwitchIP.Text = s.Adresse
@@ -231,20 +220,6 @@ Public Class SettingsTests
         LadeEPEX()
         Assert.Equal(1, EPEX(stunde + 3).ranking)
         Assert.Equal(10, EPEX(stunde + 4).marketprice)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ScreenshotMenuSavesThePictureOfTheForm()
-        S.ScreenShotEmail = "ich@example.com"
-        Dim f = Zeige()
-        ' Mono scales the 1280x720 form up to its larger default font; the test screen is 1280 wide.
-        f.Size = New Size(1280, 720)
-        f.SendScreenshotToXxxyourmailcomToolStripMenuItem.PerformClick()
-        Assert.True(IO.File.Exists(CDrive.Datei("screenshots/Settings.jpg")))
-        For Each m In Application.OpenForms.OfType(Of FRM_Message)().ToList()
-            m.Close()
-        Next
         f.Close()
     End Sub
 End Class

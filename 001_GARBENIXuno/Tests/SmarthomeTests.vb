@@ -1,7 +1,5 @@
-Imports System.Reflection
-
 ''' <summary>
-''' The smart-home screen against LoopbackHttp standing in for the devices.
+''' The smart-home screen against the device stand-in.
 ''' </summary>
 Public Class SmarthomeTests
     Implements IDisposable
@@ -28,18 +26,6 @@ Public Class SmarthomeTests
         SmartHomeButtons(i).aktiv = True
         SmartHomeButtons(i).buttontext = "Slot " & i
         SmartHomeButtons(i).Buttonfarbe = "Orange"
-    End Sub
-
-    Private Shared Sub Ereignis(c As Control, name As String, args As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
-    End Sub
-
-    Private Shared Sub WarteBis(bis As Func(Of Boolean))
-        Dim ende = Now.AddSeconds(10)
-        Do Until bis() Or Now > ende
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
     End Sub
 
     Private Shared Function Zeige() As FRM_Smarthome
@@ -69,15 +55,14 @@ Public Class SmarthomeTests
 
     <Fact>
     Public Sub Worker_liest_jedes_Geraet_und_Timer_zeigt_es()
-        Using s As New LoopbackHttp, f = Zeige()
-            s.Antworten("/rpc/Switch.GetStatus?id=1") = "{""id"":1,""output"":true,""apower"":-12.5,""temperature"":{""tC"":53.3,""tF"":127.9}}"
-            s.Antworten("/report") = "{""power"":40.2,""relay"":false,""temperature"":21.5}"
-            s.Antworten("/meter/0") = "{""power"":5.5,""is_valid"":true}"
-            s.Antworten("/relay/0") = "{""ison"":true}"
-            s.Antworten("/rpc/Shelly.GetStatus?id=0") = "{""switch:0"":{""id"":0,""apower"":7.5,""voltage"":230.1}}"
-            s.Antworten("/rpc/EM.GetStatus?id=0") = "{""id"":0,""total_act_power"":-1500.25}"
-            s.Antworten("/aircon/get_sensor_info") = "ret=OK,htemp=23.0,otemp=9.0"
-            s.Antworten("/aircon/get_control_info") = "ret=OK,pow=1,mode=3,stemp=22.0,f_rate=A,f_dir=0"
+        Using s As New Geraet("get /rpc/Switch.GetStatus?id=1 {""id"":1,""output"":true,""apower"":-12.5,""temperature"":{""tC"":53.3,""tF"":127.9}}
+get /report {""power"":40.2,""relay"":false,""temperature"":21.5}
+get /meter/0 {""power"":5.5,""is_valid"":true}
+get /relay/0 {""ison"":true}
+get /rpc/Shelly.GetStatus?id=0 {""switch:0"":{""id"":0,""apower"":7.5,""voltage"":230.1}}
+get /rpc/EM.GetStatus?id=0 {""id"":0,""total_act_power"":-1500.25}
+get /aircon/get_sensor_info ret=OK,htemp=23.0,otemp=9.0
+get /aircon/get_control_info ret=OK,pow=1,mode=3,stemp=22.0,f_rate=A,f_dir=0"), f = Zeige()
             Slot(1, 1, s.Adresse, 1)
             SmartHomeButtons(1).TemperaturAvailable = True
             Slot(2, 2, s.Adresse)
@@ -103,7 +88,7 @@ Public Class SmarthomeTests
 
     <Fact>
     Public Sub Kacheln_schalten_oder_oeffnen_ihr_Ziel()
-        Using s As New LoopbackHttp, f = Zeige()
+        Using s As New Geraet(""), f = Zeige()
             Slot(1, 1, s.Adresse)
             Slot(2, 2, s.Adresse)
             SmartHomeButtons(2).eingeschaltet = True
@@ -127,12 +112,11 @@ Public Class SmarthomeTests
 
     <Fact>
     Public Sub Editor_zeigt_testet_und_speichert_den_Slot()
-        Using s As New LoopbackHttp, f = Zeige()
-            s.Antworten("/shelly") = "{""id"":""shellyplus1-a8032ab1""}"
+        Using s As New Geraet("get /shelly {""id"":""shellyplus1-a8032ab1""}"), f = Zeige()
             Slot(3, 1, s.Adresse, 2)
             SmartHomeButtons(3).Name = "Bath"
             f.Timer_Smarthome_Tick(Nothing, EventArgs.Empty)
-            Ereignis(f.ButtonSH3, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+            Ausloesen(f.ButtonSH3, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
             f.EditButtonToolStripMenuItem.PerformClick()
             Application.DoEvents()
 
@@ -160,12 +144,9 @@ Public Class SmarthomeTests
 
     <Fact>
     Public Sub Daikin_Panel_zeigt_und_stellt_das_Geraet_der_Kachel()
-        Using s As New LoopbackHttp, f = Zeige()
-            s.Antworten("/aircon/get_sensor_info") = "ret=OK,htemp=23.0,otemp=9.0"
-            s.Antworten("/aircon/get_control_info") = "ret=OK,pow=1,mode=3,stemp=22.0,f_rate=A,f_dir=0"
-            s.Antworten("/aircon/set_control_info?pow=1&mode=3&stemp=23&shum=0&f_rate=A&f_dir=0") = "ret=OK"
-            s.Antworten("/aircon/set_control_info?pow=1&mode=2&stemp=23&shum=0&f_rate=A&f_dir=0") = "ret=OK"
-            s.Antworten("/aircon/set_control_info?pow=0&mode=2&stemp=23&shum=0&f_rate=A&f_dir=0") = "ret=OK"
+        Using s As New Geraet("get /aircon/get_sensor_info ret=OK,htemp=23.0,otemp=9.0
+get /aircon/get_control_info ret=OK,pow=1,mode=3,stemp=22.0,f_rate=A,f_dir=0
+get /aircon/set_control_info ret=OK"), f = Zeige()
             Slot(1, 8, s.Adresse)
             f.Timer_Smarthome_Tick(Nothing, EventArgs.Empty)
 
@@ -177,12 +158,12 @@ Public Class SmarthomeTests
 
             f.Button_Temp_Plus.PerformClick()
             f.Button_Mode_Dehumity.PerformClick()
-            Ereignis(f.Label_IO, "OnClick", EventArgs.Empty)
+            Ausloesen(f.Label_IO, "OnClick")
             Assert.Equal({"23°C", "dehumidify", ""}, {f.Label_GradeEingestellt.Text, f.Label_Mode.Text, f.TextBox_Display.Text})
             Assert.Equal(3, s.Anfragen.Where(Function(a) a.StartsWith("/aircon/set_control_info")).Count)
             Assert.Equal(0, Global.GARBENIX.uno.My.Settings.dPower)
 
-            Ereignis(f.PictureBoxBackDaikin, "OnClick", EventArgs.Empty)
+            Ausloesen(f.PictureBoxBackDaikin, "OnClick")
             Assert.False(f.Panel_DaikinSim.Visible)
             Assert.False(f.Timer1.Enabled)
         End Using
@@ -190,29 +171,23 @@ Public Class SmarthomeTests
 
     <Fact>
     Public Sub Webcam_zeigt_das_Standbild()
-        ' A 2x1 BMP in bytes below 128, so it passes LoopbackHttp's text answer unchanged.
-        Dim bmp = "BM>" & New String(Chr(0), 7) & "6" & New String(Chr(0), 3) & "(" & New String(Chr(0), 3) &
-            Chr(2) & New String(Chr(0), 3) & Chr(1) & New String(Chr(0), 3) & Chr(1) & Chr(0) & Chr(24) & New String(Chr(0), 25) &
-            Chr(16) & Chr(32) & Chr(48) & Chr(16) & Chr(32) & Chr(48) & Chr(0) & Chr(0)
-        Using s As New LoopbackHttp, f = Zeige()
-            s.Antworten("/cgi-bin/api.cgi?cmd=Snap&channel=0&user=u&password=p") = bmp
+        Using s As New Geraet("get /cgi-bin/api.cgi?cmd=Snap&channel=0&user=u&password=p @" & IO.Path.Combine(RepoRoot, "stubs", "devicesim", "snapshot.png")), f = Zeige()
             Slot(1, 5, s.Adresse)
             SmartHomeButtons(1).ReoLinkLogin = "u"
             SmartHomeButtons(1).ReoLinkPassword = "p"
             f.Timer_Smarthome_Tick(Nothing, EventArgs.Empty)
 
             f.ButtonSH1.PerformClick()
-            WarteBis(Function() f.PictureBox_Webcam.Image IsNot Nothing AndAlso f.PictureBox_Webcam.Image.Width = 2)
-            Assert.Equal(Color.FromArgb(48, 32, 16), CType(f.PictureBox_Webcam.Image, Bitmap).GetPixel(0, 0))
-            Ereignis(f.PictureBox_Webcam, "OnClick", EventArgs.Empty)
+            WarteBis(Function() f.PictureBox_Webcam.Image IsNot Nothing AndAlso f.PictureBox_Webcam.Image.Width = 64)
+            Assert.Equal(Color.Orange.ToArgb, CType(f.PictureBox_Webcam.Image, Bitmap).GetPixel(0, 0).ToArgb)
+            Ausloesen(f.PictureBox_Webcam, "OnClick")
             Assert.False(f.PictureBox_Webcam.Visible)
         End Using
     End Sub
 
     <Fact>
     Public Sub Webserver_veroeffentlicht_markierte_Temperaturen()
-        Using s As New LoopbackHttp, f = Zeige()
-            s.Antworten("/report") = "{""power"":0,""relay"":true,""temperature"":21.5}"
+        Using s As New Geraet("get /report {""power"":0,""relay"":true,""temperature"":21.5}"), f = Zeige()
             Slot(1, 2, s.Adresse)
             SmartHomeButtons(1).Name = "Living room"
             SmartHomeButtons(1).TemperaturAvailable = True
@@ -231,7 +206,7 @@ Public Class SmarthomeTests
     <Fact>
     Public Sub Zurueck_schliesst_den_Bildschirm()
         Dim f = Zeige()
-        Ereignis(f.Label_Titel, "OnClick", EventArgs.Empty)
+        Ausloesen(f.Label_Titel, "OnClick")
         Assert.True(f.IsDisposed)
     End Sub
 End Class

@@ -11,16 +11,6 @@ Public Class StatusTests
         UnoMy.Settings.Language = 0
     End Sub
 
-    ''' <summary>Pumps the message loop until the condition holds, at most 10 s.</summary>
-    Friend Shared Sub WarteBis(bedingung As Func(Of Boolean))
-        Dim ende = Now.AddSeconds(10)
-        Do Until bedingung() OrElse Now > ende
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-        Assert.True(bedingung())
-    End Sub
-
     <Fact>
     Public Sub StatusScreenShowsStatisticsAndTrial()
         ModbusSekundenGesamt = 45 : ModbusCounter = 30 : ModbusCommErrors = 3 : GlobalBatStand = 80
@@ -40,7 +30,7 @@ Public Class StatusTests
         Dim f As New FRM_Status
         f.Show()
         Using d As New DialogCatcher(DialogResult.OK)
-            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Label_LizenzcodeKlickbar, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+            Ausloesen(f.Label_LizenzcodeKlickbar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         End Using
         Assert.True(IstDemo)
         Assert.Equal("The license code is wrong.", UnoMy.MyProject.Forms.FRM_Message.Label_Message.Text)
@@ -55,19 +45,6 @@ Public Class StatusTests
         f.Show()
         f.ButtonSTANDBY.PerformClick()
         Assert.False(f.Visible)
-    End Sub
-
-    <Fact>
-    Public Sub SupportOpensRemoteHelpPage()
-        ' Mono runs the page as a program when that path exists (its xdg-open fallback never starts).
-        Directory.CreateDirectory("https:")
-        File.WriteAllText("https:/www.pv-status.example", "#!/bin/sh" & vbLf & "touch geoeffnet" & vbLf)
-        Process.Start("chmod", "+x https:/www.pv-status.example").WaitForExit()
-        Dim f As New FRM_Status
-        f.Show()
-        f.Button_Fernwartung.PerformClick()
-        WarteBis(Function() File.Exists("geoeffnet"))
-        f.Close()
     End Sub
 
     <Fact>

@@ -19,13 +19,13 @@ Public Class WebserverTests
     Public Sub WebServerGivesLiveValuesThatAnotherInstanceReads()
         ' Started off the test thread: xunit would wait for the endless worker at the end of the test.
         If Not BGW_Webserver.IsBusy Then Task.Run(Sub() BGW_Webserver.RunWorkerAsync()).Wait()
-        StatusTests.WarteBis(Function()
-                                 Try
-                                     Return Hole("/CMD") = "-"
-                                 Catch
-                                     Return False
-                                 End Try
-                             End Function)
+        WarteBis(Function()
+                     Try
+                         Return Hole("/CMD") = "-"
+                     Catch
+                         Return False
+                     End Try
+                 End Function)
         Inverter_DCPower = 4.25 : Battery_SOC = 55 : Inverter_Grid = -1.5 : Inverter_Hauslast = 2.5
         Dim json = Hole("/all")
         Assert.Contains("""BatterySOC"":55", Hole("/settings"))
@@ -40,32 +40,19 @@ Public Class WebserverTests
 
     <Fact>
     Public Sub AppLinkPostsLiveValuesAndStopsWallboxOnGOEOFF()
-        Dim frei As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        frei.Start()
-        Dim adresse = "http://127.0.0.1:" & CType(frei.LocalEndpoint, IPEndPoint).Port & "/"
-        frei.Stop()
-        Using goe As New LoopbackHttp, app As New HttpListener
-            goe.Antworten("/api/set?frc=1") = "{}"
-            UnoMy.Settings.GOE_IP = goe.Adresse
+        Using g As New Geraet("get /api/set {}
+get /app.php GOEOFF")
+            UnoMy.Settings.GOE_IP = g.Adresse
             UnoMy.Settings.APPPassword = "geheim12345"
-            app.Prefixes.Add(adresse)
-            APP_URL = adresse & "app.php"
-            app.Start()
+            APP_URL = "http://" & g.Adresse & "/app.php"
             Inverter_DCPower = 3.75
             BGW_BOPVAPP.RunWorkerAsync()
-            Dim warten = app.BeginGetContext(Nothing, Nothing)
-            Assert.True(warten.AsyncWaitHandle.WaitOne(10000))
-            Dim anfrage = app.EndGetContext(warten)
-            Dim inhalt = New IO.StreamReader(anfrage.Request.InputStream).ReadToEnd()
-            Dim antwort = Text.Encoding.UTF8.GetBytes("GOEOFF" & vbCrLf)
-            anfrage.Response.OutputStream.Write(antwort, 0, antwort.Length)
-            anfrage.Response.Close()
-            StatusTests.WarteBis(Function() Not BGW_BOPVAPP.IsBusy)
-            Assert.Contains("password=geheim12345", inhalt)
-            Assert.Contains("Inverter_InputPower%22%3A3.75", inhalt)
+            WarteBis(Function() Not BGW_BOPVAPP.IsBusy)
+            Assert.Contains("password=geheim12345", g.Log)
+            Assert.Contains("Inverter_InputPower%22%3A3.75", g.Log)
             Assert.True(UnoMy.Settings.APPActive)
             Assert.Equal(1, UnoMy.Settings.GOE_MANUAL_SWITCH_OVERRIDE)
-            Assert.Contains("/api/set?frc=1", goe.Anfragen)
+            Assert.Contains("/api/set?frc=1", g.Anfragen)
         End Using
     End Sub
 
@@ -75,7 +62,7 @@ Public Class WebserverTests
         APP_URL = "http://127.0.0.1:9/app.php"
         Dim fehler = BOPVAPPERRORS
         BGW_BOPVAPP.RunWorkerAsync()
-        StatusTests.WarteBis(Function() Not BGW_BOPVAPP.IsBusy)
+        WarteBis(Function() Not BGW_BOPVAPP.IsBusy)
         Assert.Equal(fehler + 1, BOPVAPPERRORS)
         Assert.Equal("GARBENIX.app - Something is maybe wrong.", WebserverMessage)
     End Sub

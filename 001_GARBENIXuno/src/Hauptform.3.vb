@@ -182,9 +182,11 @@ Partial Public Class Hauptform
 
     Private Sub Button_Goe_Click(sender As Object, e As EventArgs) Handles Button_Goe_Auto.Click, Button_Goe_off.Click, Button_Goe_on.Click
         TouchBeep()
-        If sender Is Button_Goe_Auto Then WallboxManuellSchalten("GOEAUTO")
-        If sender Is Button_Goe_off Then WallboxManuellSchalten("GOEOFF")
-        If sender Is Button_Goe_on Then WallboxManuellSchalten("GOEON")
+        ' The panel gives the same commands as the app, and they take the app's path.
+        If sender Is Button_Goe_Auto Then BOPVAPPDATA = "GOEAUTO"
+        If sender Is Button_Goe_off Then BOPVAPPDATA = "GOEOFF"
+        If sender Is Button_Goe_on Then BOPVAPPDATA = "GOEON"
+        BGW_BOPVAPP_RunWorkerCompleted(sender, Nothing)
     End Sub
 
     ''' <summary>

@@ -101,7 +101,6 @@ Module MDL_Fronius
         ' begins right after the colon.
         _startTZ = InStr(web_string, "SOC':")
         If _startTZ = 0 Then
-            If Not My.Settings.BatteryAvailable Then Exit Sub
             ErrorLog("Error searching for Inverter's SOC in Fronius API")
             FroniusCommErrors = FroniusCommErrors + 1
             Exit Sub

@@ -464,7 +464,7 @@ Partial Module MDL_Hauptmodul
     End Function
 
     ''' <summary>
-    ''' Licence code of a hardware ID: the ID reversed, digits shifted by 7 and letters by 11.
+    ''' The licence code of a hardware ID.
     ''' </summary>
     Public Function EncryptionShiftReverse(Eingabe As String) As String
         Dim Ergebnis As String = ""

@@ -32,41 +32,34 @@ Partial Module MDL_Hauptmodul
         ' "OK" means no command. Any unrecognised text only sets a web server message.
         If Not BOPVAPPDATA = "OK" Then
             Select Case BOPVAPPDATA
-                Case "GOEAUTO", "GOEOFF", "GOEON"
-                    WallboxManuellSchalten(BOPVAPPDATA)
+                Case "GOEAUTO"
+                    ' The override values used are 0 for auto, 1 for off and 2 for on.
+                    My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 0
+                    WallboxSchaltCounter = 2
+                    Hauptform.ShowButton_GOE()
+                Case "GOEOFF"
+                    My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 1
+                    WallboxStop()
+                    Hauptform.ButtonGOE.BackColor = Color.Gray
+                    Hauptform.ShowButton_GOE()
+                Case "GOEON"
+                    My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 2
+
+                    My.Settings.GOE_Ampere = My.Settings.GOE_MAXAMPERE
+                    ' Charging starts at maximum current, with 1 phase when limited and 2
+                    ' otherwise.
+                    If My.Settings.GOE_LIMITTO1Phase Then
+                        My.Settings.GOE_Phases = 1
+                    Else
+                        My.Settings.GOE_Phases = 2
+                    End If
+                    WallboxStart(My.Settings.GOE_Ampere, My.Settings.GOE_Phases)
+                    Hauptform.ButtonGOE.BackColor = Color.MediumSeaGreen
+                    Hauptform.ShowButton_GOE()
                 Case Else
                     WebserverMessage = "GARBENIX.app - Something is maybe wrong."
             End Select
         End If
-    End Sub
-
-    ''' <summary>
-    ''' Manual wallbox override, from the app's commands and the wallbox panel alike. ShowButton_GOE
-    ''' colours the button by the override.
-    ''' </summary>
-    Public Sub WallboxManuellSchalten(Befehl As String)
-        Select Case Befehl
-            Case "GOEAUTO"
-                ' The override values used are 0 for auto, 1 for off and 2 for on.
-                My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 0
-                WallboxSchaltCounter = 2
-            Case "GOEOFF"
-                My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 1
-                WallboxStop()
-            Case "GOEON"
-                My.Settings.GOE_MANUAL_SWITCH_OVERRIDE = 2
-
-                My.Settings.GOE_Ampere = My.Settings.GOE_MAXAMPERE
-                ' Charging starts at maximum current, with 1 phase when limited and 2
-                ' otherwise.
-                If My.Settings.GOE_LIMITTO1Phase Then
-                    My.Settings.GOE_Phases = 1
-                Else
-                    My.Settings.GOE_Phases = 2
-                End If
-                WallboxStart(My.Settings.GOE_Ampere, My.Settings.GOE_Phases)
-        End Select
-        Hauptform.ShowButton_GOE()
     End Sub
 
 #End Region

@@ -1,5 +1,3 @@
-Imports System.Net
-
 Public Class DeviceTestTests
 
     Public Sub New()
@@ -48,12 +46,11 @@ Public Class DeviceTestTests
 
     <Fact>
     Public Sub HttpTestsShowWhatTheDevicesAnswered()
-        Using s As New LoopbackHttp, d As New DialogCatcher
-            s.Antworten("/rpc/Switch.GetStatus?id=0") = "{""apower"":-150.5}"
-            s.Antworten("/meter/0") = "{""power"":42}"
-            s.Antworten("/all") = "{""DCPower"":3210}"
-            s.Antworten("/api/status?filter=amp,psm,frc,fna,modelStatus,car,err") = "{""amp"":16}"
-            s.Antworten("/report") = "{""temperature"":21.5}"
+        Using s As New Geraet("get /rpc/Switch.GetStatus?id=0 {""apower"":-150.5}
+get /meter/0 {""power"":42}
+get /all {""DCPower"":3210}
+get /api/status?filter=amp,psm,frc,fna,modelStatus,car,err {""amp"":16}
+get /report {""temperature"":21.5}"), d As New DialogCatcher
             Dim form = Geraete(s.Adresse)
             AlleTesten(form)
             Assert.Contains(FormatNumber(150.5, 2) & " W", d.Texts(0))
@@ -67,12 +64,8 @@ Public Class DeviceTestTests
 
     <Fact>
     Public Sub HttpTestsWithNothingListeningShowTheError()
-        Dim frei As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        frei.Start()
-        Dim adresse = frei.LocalEndpoint.ToString()
-        frei.Stop()
         Using d As New DialogCatcher
-            Dim form = Geraete(adresse)
+            Dim form = Geraete("127.0.0.1:" & FreierPort())
             AlleTesten(form)
             Assert.Contains("Connection Error Switch 1", d.Texts(0))
             Assert.StartsWith("ERROR", d.Texts(1))

@@ -1,9 +1,8 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Gives each test a fresh working folder (tempconfig.dat and tempsim.dat land in the current
-''' folder) and clears the values the program keeps in memory; raises protected control events.
+''' folder) and clears the values the program keeps in memory.
 ''' </summary>
 Public Module MiniOrdner
     Public Function Neu() As String
@@ -14,8 +13,4 @@ Public Module MiniOrdner
         SimDaten = New SIM_struct(3) {}
         Return ordner
     End Function
-
-    Public Sub Ausloesen(steuerelement As Control, methode As String, e As EventArgs)
-        steuerelement.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(steuerelement, {e})
-    End Sub
 End Module

@@ -21,14 +21,14 @@ Public Class SimulatorTests
         Dim haupt As New FRM_Hauptform
         haupt.Show()
         Eingabe.Start()
-        MiniOrdner.Ausloesen(haupt.PictureBox1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Ausloesen(haupt.PictureBox1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
         Eingabe.Stop()
         Dim sim = Global.GARBENIX.mini.config.My.MyProject.Forms.FRM_Fronius
         Assert.True(sim.Visible)
         sim.TrackBar_SOC1.Value = 55
-        MiniOrdner.Ausloesen(sim.TrackBar_SOC1, "OnScroll", EventArgs.Empty)
+        Ausloesen(sim.TrackBar_SOC1, "OnScroll")
         sim.TrackBar_PGRID3.Value = -300
-        MiniOrdner.Ausloesen(sim.TrackBar_PGRID3, "OnScroll", EventArgs.Empty)
+        Ausloesen(sim.TrackBar_PGRID3, "OnScroll")
         Assert.Equal("55 %", sim.Label_SocWert1.Text)
         Assert.Equal("-300 W", sim.Label_Grid3.Text)
 

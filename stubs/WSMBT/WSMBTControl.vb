@@ -5,17 +5,11 @@ Public Enum Mode
     TCP_IP
 End Enum
 
-' Values 1 to 11 are the Modbus exception codes a device answers with.
+' A device's Modbus exception code is returned as its value.
 Public Enum Result
     SUCCESS = 0
-    ILLEGAL_FUNCTION = 1
     ILLEGAL_DATA_ADDRESS = 2
-    ILLEGAL_DATA_VALUE = 3
-    SLAVE_DEVICE_FAILURE = 4
-    ACKNOWLEDGE = 5
     SLAVE_DEVICE_BUSY = 6
-    GATEWAY_PATH_UNAVAILABLE = 10
-    GATEWAY_TARGET_FAILED = 11
     ISCLOSED = 100
     CONNECT_ERROR
     RESPONSE_TIMEOUT

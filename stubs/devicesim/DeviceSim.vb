@@ -11,7 +11,6 @@ Imports System.Threading
 Module DeviceSim
     Private Wertedatei, Logdatei As String
     Private Geladen As Date
-    Private Verzoegerung As Integer
     Private ReadOnly Register As New Dictionary(Of Integer, UShort)
     Private ReadOnly Variablen As New Dictionary(Of String, String)
     Private ReadOnly Antworten As New Dictionary(Of String, String)
@@ -71,7 +70,7 @@ Module DeviceSim
         SyncLock Sperre
             If File.GetLastWriteTimeUtc(Wertedatei) = Geladen Then Return
             Geladen = File.GetLastWriteTimeUtc(Wertedatei)
-            Register.Clear() : Variablen.Clear() : Antworten.Clear() : Setzen.Clear() : Verzoegerung = 0
+            Register.Clear() : Variablen.Clear() : Antworten.Clear() : Setzen.Clear()
             For Each zeile In File.ReadAllLines(Wertedatei)
                 Dim t = zeile.Trim.Split(New Char() {" "c}, 3, StringSplitOptions.RemoveEmptyEntries)
                 If t.Length < 2 OrElse t(0).StartsWith("#") Then Continue For
@@ -89,7 +88,6 @@ Module DeviceSim
                     Case "var" : Variablen(t(1)) = rest
                     Case "get" : Antworten(t(1)) = rest
                     Case "set" : Setzen(t(1)) = rest.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
-                    Case "delay" : Verzoegerung = CInt(t(1))
                 End Select
             Next
         End SyncLock
@@ -125,7 +123,6 @@ Module DeviceSim
                             antwort.AddRange({CByte(pdu(0) Or &H80), 1})
                     End Select
                 End SyncLock
-                Thread.Sleep(Verzoegerung)
                 Dim rahmen As New List(Of Byte) From {kopf(0), kopf(1), 0, 0, CByte((antwort.Count + 1) >> 8), CByte((antwort.Count + 1) And &HFF), kopf(6)}
                 rahmen.AddRange(antwort)
                 s.Write(rahmen.ToArray, 0, rahmen.Count)
@@ -151,7 +148,7 @@ Module DeviceSim
         Dim pfad = k.Request.Url.PathAndQuery, nurPfad = k.Request.Url.AbsolutePath
         Dim daten As Byte() = Nothing, bekannt = False
         SyncLock Sperre
-            Log("http GET " & pfad)
+            Log("http " & k.Request.HttpMethod & " " & pfad & If(k.Request.HasEntityBody, " " & New StreamReader(k.Request.InputStream).ReadToEnd(), ""))
             Dim zuweisungen As String() = Nothing, body As String = Nothing
             If Setzen.TryGetValue(pfad, zuweisungen) OrElse Setzen.TryGetValue(nurPfad, zuweisungen) Then
                 bekannt = True
@@ -170,7 +167,6 @@ Module DeviceSim
                 End If
             End If
         End SyncLock
-        Thread.Sleep(Verzoegerung)
         If Not bekannt Then k.Response.StatusCode = 404
         If daten IsNot Nothing Then k.Response.OutputStream.Write(daten, 0, daten.Length)
         k.Response.Close()

@@ -12,18 +12,10 @@
 #include <unistd.h>
 
 /* lc: dongle driver. No dongle is attached, so none is found and no handle is ever valid. */
-enum { LC_INVALID_PARAMETER = 3, LC_FIND_DEVICE_FAILED = 2, LC_OTHER_ERROR = 12 };
+enum { LC_INVALID_PARAMETER = 3, LC_FIND_DEVICE_FAILED = 2 };
 int LC_open(int vendor, int index, int *handle) { *handle = 0; return LC_FIND_DEVICE_FAILED; }
 int LC_close(int h) { return LC_INVALID_PARAMETER; }
-int LC_passwd(int h, int flag, const char *pw) { return LC_INVALID_PARAMETER; }
-int LC_read(int h, int block, unsigned char *buf) { return LC_INVALID_PARAMETER; }
-int LC_write(int h, int block, unsigned char *buf) { return LC_INVALID_PARAMETER; }
-int LC_encrypt(int h, unsigned char *in, unsigned char *out) { return LC_INVALID_PARAMETER; }
-int LC_decrypt(int h, unsigned char *in, unsigned char *out) { return LC_INVALID_PARAMETER; }
-int LC_set_passwd(int h, int flag, const char *pw, int retries) { return LC_INVALID_PARAMETER; }
-int LC_change_passwd(int h, int flag, const char *o, const char *n) { return LC_INVALID_PARAMETER; }
 int LC_get_hardware_info(int h, void *info) { return LC_INVALID_PARAMETER; }
-int LC_get_software_info(void *info) { return LC_OTHER_ERROR; }
 
 /* kernel32 */
 int Beep(int freq, int ms) { usleep(ms * 1000); return 1; }
