@@ -504,11 +504,12 @@ Partial Public Class FRM_Reports
             For k = 0 To Namen.Length - 1
                 ' A series that stays at zero is left out, with its legend.
                 If Spitze(k) = 0 Then Continue For
+                Dim Stift As Pen = FRM_Awattar.Round2Pencil(PenKurve, Farben(k))
                 For n = 1 To Anzahl - 1
                     Dim PixelLinks As Integer = CInt(n / Multiplikator) - Startwert
                     Dim PuffferRechts As Integer = Umrechnung * 100 / Maximum * Werte(k, n)
                     Dim PuffferLinks As Integer = Umrechnung * 100 / Maximum * Werte(k, n + 1)
-                    If PixelLinks >= 0 And (PuffferRechts > 0 Or PuffferLinks > 0) Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenKurve, Farben(k)), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
+                    If PixelLinks >= 0 And (PuffferRechts > 0 Or PuffferLinks > 0) Then XGraphic.DrawLine(Stift, PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
                 Next
                 Dim Legende As String = Namen(k)
                 If My.Settings.ShowReportValues = 1 And Not JahresAuswertung And Art <> 1 Then Legende &= ":  " & FormatNumber(Summe(k), 2) & " kWh"
