@@ -195,6 +195,7 @@ Partial Public Class FRM_Reports
                 End Select
                 If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(Round1Pencil(PenEingang, Color.Orange), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
             Next
+            PenEingang.Dispose()
 
             Dim Stunde As String = "Inverter"
 
@@ -526,6 +527,7 @@ Partial Public Class FRM_Reports
 
                 If PuffferRechts > 0 Or PuffferLinks > 0 Then XGraphic.DrawLine(FRM_Awattar.Round2Pencil(PenDC, Color.Yellow), PixelLinks + LinksAbstand, BalkenHoehe - PuffferRechts, PixelLinks + LinksAbstand + 1, BalkenHoehe - PuffferLinks)
             Next
+            PenDC.Dispose()
 
             Dim ZeilenCounter As Integer = 15
 
