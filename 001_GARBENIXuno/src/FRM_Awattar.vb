@@ -28,7 +28,7 @@ Public Class FRM_Awattar
   ''' <summary>
   ''' If the TOU panel is open, its values are first copied to the small controls, because only the
   ''' small controls are written to the settings here. The min price span is not read here; its
-  ''' buttons store it directly.
+  ''' buttons and ButtonSAVE store it directly.
   ''' </summary>
   Private Sub Panel_Back_Click(sender As Object, e As EventArgs) Handles PictureBox_Back.Click, Label_Titel.Click, Panel_Back.Click
     Call TouchBeep()
@@ -354,6 +354,7 @@ Public Class FRM_Awattar
         balkenbreite = 23
         balkenzwischenraum = 46
         extra_rand_um_blitz = 12
+        schriftart.Dispose()
         schriftart = New Font("Microsoft YaHei UI", 16)
         abstandBalkenStromstaerkeW = 6
         abstandBalkenpreis = 20
@@ -490,6 +491,9 @@ Public Class FRM_Awattar
 
       Next
 
+      sf.Dispose()
+      DerPen.Dispose()
+      schriftart.Dispose()
     End Using
     Panel_SpotGrafik.BackgroundImage = ZeichenFlaeche
   End Sub
@@ -567,6 +571,7 @@ Public Class FRM_Awattar
       End If
     End If
     My.Settings.EPEXBattery = CheckBox_AkkuLaden.Checked
+    CheckBox_touactivebig.Checked = CheckBox_AkkuLaden.Checked
   End Sub
 
   Private Sub Panel_Back_Paint(sender As Object, e As PaintEventArgs) Handles Panel_Back.Paint
@@ -612,6 +617,7 @@ Public Class FRM_Awattar
   Private Sub Button_RecoveryLuna_Click(sender As Object, e As EventArgs) Handles Button_RecoveryLuna.Click
     Call TouchBeep()
     CheckBox_AkkuLaden.Checked = False ' Switch off the battery control feature to avoid the battery mode from being automatically changed next time!
+    CheckBox_touactivebig.Checked = False
 
     My.Settings.EPEXBattery = False
     My.Settings.Save()
@@ -707,10 +713,11 @@ Public Class FRM_Awattar
   End Sub
 
   ''' <summary>
-  ''' A click on any of the compact battery rules opens the large TOU panel at 32,173. The MouseDown
-  ''' handler below does the same for most of these controls.
+  ''' A click on any of the compact battery rules opens the large TOU panel at 32,173, unless working
+  ''' mode 0 locks them. The MouseDown handler below does the same for most of these controls.
   ''' </summary>
   Private Sub TOU_Click(sender As Object, e As EventArgs) Handles PictureBox_Battery.Click, Label_Ranking.Click, NumericUpDown_MaxSOC.Click, NumericUpDownRanking.Click, Label_PriceUnder.Click, Label_ChargeMaximum.Click, Label_Cent.Click, Label1.Click, NumericUpDown_Price.Click
+    If ModbusBatteryWorkingMode = 0 Then Exit Sub
     Call TouchBeep()
     Panel_TOU.Left = 32
     Panel_TOU.Top = 173
@@ -720,7 +727,8 @@ Public Class FRM_Awattar
   End Sub
 
   ''' <summary>
-  ''' Copies the panel values to the small controls, which the back handler saves. The settings
+  ''' Copies the panel values to the small controls, which the back handler saves, and stores the
+  ''' min price span. The settings
   ''' already hold these values from the buttons and LostFocus handlers.
   ''' </summary>
   Private Sub ButtonSAVE_Click(sender As Object, e As EventArgs) Handles ButtonSAVE.Click
@@ -731,6 +739,7 @@ Public Class FRM_Awattar
     NumericUpDownRanking.Value = NumericUpDown_rankingbig.Value
 
 
+    My.Settings.EPEXRankingMinPriceSpan = NumericUpDown_pricespan.Value
     EPEXTag = Now ' Immer wieder Heute anzeigen nach change of settings.
 
     Call ZeichneSpotGrafik()
@@ -827,6 +836,7 @@ Public Class FRM_Awattar
   End Sub
 
   Private Sub CheckBox_AkkuLaden_MouseDown(sender As Object, e As MouseEventArgs) Handles CheckBox_AkkuLaden.MouseDown, PictureBox_Battery.MouseDown, NumericUpDownRanking.MouseDown, NumericUpDown_MaxSOC.MouseDown, Label_Ranking.MouseDown, Label_ChargeMaximum.MouseDown, Label_PriceUnder.MouseDown, NumericUpDown_Price.MouseDown, Label_Cent.MouseDown, Label1.MouseDown
+    If ModbusBatteryWorkingMode = 0 Then Exit Sub
     Call TouchBeep()
     Panel_TOU.Left = 32
     Panel_TOU.Top = 173
