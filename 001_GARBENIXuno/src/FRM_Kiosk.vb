@@ -391,6 +391,7 @@ Partial Class FRM_Kiosk
         Dim okInput As String = InputBoxOwn("Please set maximum DC power for the power circle:", "Set Max DC Power", My.Settings.MaxDCPower.ToString)
         ' Empty input falls back to 20.
         If Trim(okInput) = "" Then okInput = "20"
+        If Not IsNumeric(okInput) Then Exit Sub
         Dim tv As Double = CDbl(okInput)
         ' The lower bound of 1 keeps the divisor at 1029 and 1041 from reaching zero.
         If tv < 1 Then tv = 1
