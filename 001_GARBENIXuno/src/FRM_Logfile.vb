@@ -56,7 +56,7 @@ Public Class FRM_Logfile
         If CInt(fileinfo.Length / 1024 / 1024) > 5 Then
             RichTextBox1.Text = "File 'c:/BOPVuno/" + ListBox1.Items.Item(ListBox1.SelectedIndex).ToString + "' is to big to view in this function"
         Else
-            ' If loading fails, the previous text and the save button state stay as they were.
+            ' If loading fails, the error is shown in place of the text and the save button is hidden.
             Try
 
 
@@ -72,6 +72,8 @@ Public Class FRM_Logfile
                 RichTextBox1.Select(RichTextBox1.Text.Length, 0)
 
             Catch ex As Exception
+                RichTextBox1.Text = "File 'c:/BOPVuno/" + ListBox1.Items.Item(ListBox1.SelectedIndex).ToString + "' could not be loaded: " + ex.Message
+                ButtonSaveLog.Visible = False
             End Try
         End If
 
