@@ -188,6 +188,8 @@ Partial Public Class FRM_Reports
                     G.FillRectangle(FillBrush, New Rectangle(New Point(120, DiagrammOverHot), FillSize))
                     G.DrawString("Temp1: " & FormatNumber(Temp1MinLogDay, 1) & " - " & FormatNumber(Temp1MaxLogDay, 1) & " °C", Schriftart16, Brushes.YellowGreen, 120, DiagrammOverHot)
                 End If
+                FillBrush.Dispose()
+                PenOrange2.Dispose()
             End Using
             ' Only reached when drawing succeeds. Any exception is swallowed and the previous
             ' background stays.
