@@ -23,5 +23,5 @@ Partial Public Class FRM_Reports
     ''' Declared against the ANSI entry point and used with CB_SHOWDROPDOWN to open or close a combo
     ''' box list from code. A nonzero wParam shows the list and zero hides it.
     ''' </summary>
-    Private Declare Ansi Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Object) As Long
+    Private Declare Ansi Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 End Class
