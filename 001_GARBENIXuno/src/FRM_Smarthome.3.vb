@@ -230,9 +230,9 @@ Partial Public Class FRM_Smarthome
                         pos = InStr(str, ",") - 1
                         If pos > 0 Then
                             Dim strTemperatur As String = Strings.Left(str, pos)
-                            ' The dot is swapped for a comma so the later conversion reads the
-                            ' number under a culture that uses a comma as the decimal separator.
-                            strTemperatur = strTemperatur.Replace(".", ",")
+                            ' The dot is swapped for the current culture's decimal separator, which
+                            ' the conversion to Double follows.
+                            strTemperatur = strTemperatur.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                             SmartHomeButtons(index).Temperatur = strTemperatur
 
                         End If
@@ -338,9 +338,9 @@ Partial Public Class FRM_Smarthome
                 subtxt = Strings.Right(AntwortZeile, AntwortZeile.Length - startpos - 7)
                 startpos = InStr(subtxt, ",")
                 SubStr = Trim(Strings.Left(subtxt, startpos - 1))
-                ' Same dot-to-comma swap as for the temperature. The conversion to Double on the
-                ' next line follows the current culture.
-                SubStr = SubStr.Replace(".", ",")
+                ' Same swap as for the temperature. The conversion to Double on the next line
+                ' follows the current culture.
+                SubStr = SubStr.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 Dim BetriebsLeistung As Double = SubStr
                 If BetriebsLeistung < 0 Then BetriebsLeistung = BetriebsLeistung * -1
                 SmartHomeButtons(index).Smartmeter = BetriebsLeistung
