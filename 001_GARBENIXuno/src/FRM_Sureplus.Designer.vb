@@ -474,7 +474,7 @@ Partial Class FRM_Sureplus
         Me.ComboBox_TimeTo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ComboBox_TimeTo.Font = New System.Drawing.Font("Microsoft YaHei UI", 18.0!)
         Me.ComboBox_TimeTo.FormattingEnabled = True
-        Me.ComboBox_TimeTo.Items.AddRange(New Object() {"00:00", "01:00", "02:00", "03:00", "04:00", "05:00", "06:00", "07:00", "08:00", "09:00", "10:00", "12:00", "13:00", "14:00", "15:00", "16:00", "18:00", "19:00", "20:00", "21:00", "22:00", "23:00", "23:59"})
+        Me.ComboBox_TimeTo.Items.AddRange(New Object() {"00:00", "01:00", "02:00", "03:00", "04:00", "05:00", "06:00", "07:00", "08:00", "09:00", "10:00", "11:00", "12:00", "13:00", "14:00", "15:00", "16:00", "17:00", "18:00", "19:00", "20:00", "21:00", "22:00", "23:00", "23:59"})
         Me.ComboBox_TimeTo.Location = New System.Drawing.Point(930, 218)
         Me.ComboBox_TimeTo.Name = "ComboBox_TimeTo"
         Me.ComboBox_TimeTo.Size = New System.Drawing.Size(89, 39)
@@ -510,7 +510,7 @@ Partial Class FRM_Sureplus
         Me.ComboBox_TimeFrom.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ComboBox_TimeFrom.Font = New System.Drawing.Font("Microsoft YaHei UI", 18.0!)
         Me.ComboBox_TimeFrom.FormattingEnabled = True
-        Me.ComboBox_TimeFrom.Items.AddRange(New Object() {"00:00", "01:00", "02:00", "03:00", "04:00", "05:00", "06:00", "07:00", "08:00", "09:00", "10:00", "12:00", "13:00", "14:00", "15:00", "16:00", "18:00", "19:00", "20:00", "21:00", "22:00", "23:00", "23:59"})
+        Me.ComboBox_TimeFrom.Items.AddRange(New Object() {"00:00", "01:00", "02:00", "03:00", "04:00", "05:00", "06:00", "07:00", "08:00", "09:00", "10:00", "11:00", "12:00", "13:00", "14:00", "15:00", "16:00", "17:00", "18:00", "19:00", "20:00", "21:00", "22:00", "23:00", "23:59"})
         Me.ComboBox_TimeFrom.Location = New System.Drawing.Point(930, 173)
         Me.ComboBox_TimeFrom.Name = "ComboBox_TimeFrom"
         Me.ComboBox_TimeFrom.Size = New System.Drawing.Size(89, 39)
