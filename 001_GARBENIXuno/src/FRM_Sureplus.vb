@@ -301,9 +301,12 @@ Public Class FRM_Sureplus
 
         Sureplus(AktuellerSurePlusIndexInBearbeitung).IP = TextBoxSwitchIP.Text
 
-        ' CInt throws on text that is not numeric. The combo box also accepts typed text, not just
-        ' the items 0..3.
-        Sureplus(AktuellerSurePlusIndexInBearbeitung).Kanal = CInt(ComboBoxDEVCHANNEL.Text)
+        ' Text that is not numeric keeps the stored channel. The combo box also accepts typed text,
+        ' not just the items 0..3.
+        Dim kanal As Integer
+        If Integer.TryParse(ComboBoxDEVCHANNEL.Text, kanal) Then
+            Sureplus(AktuellerSurePlusIndexInBearbeitung).Kanal = kanal
+        End If
 
         Sureplus(AktuellerSurePlusIndexInBearbeitung).AllowedFrom = ComboBox_TimeFrom.Text
         Sureplus(AktuellerSurePlusIndexInBearbeitung).AllowedTo = ComboBox_TimeTo.Text
@@ -342,10 +345,11 @@ Public Class FRM_Sureplus
         ' Lets the disabled button repaint before the switching run blocks the UI thread.
         Windows.Forms.Application.DoEvents()
 
-        ' This uses the saved mode, not the combo box, because the form is read only afterwards.
+        ' This uses the mode chosen in the combo box, because the form is read into the rule only
+        ' afterwards.
         ' Battery mode keeps its last switch state, since its on and off thresholds differ and the
         ' result depends on it. Every other mode is worked out again from OFF.
-        If Sureplus(AktuellerSurePlusIndexInBearbeitung).SurePlusMode <> 1 Then
+        If ComboBoxSurePlusMode.SelectedIndex <> 1 Then
             Sureplus(AktuellerSurePlusIndexInBearbeitung).IstEingeschaltet = False
 
         End If
