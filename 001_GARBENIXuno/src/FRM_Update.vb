@@ -29,7 +29,13 @@ Public Class FRM_Update
 
         Warte(0.2)
         Dim SourceDateiname As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "_GARBENIX.uno_Setup.exe")
-        If File.Exists(SourceDateiname) Then File.Delete(SourceDateiname)
+        If File.Exists(SourceDateiname) Then
+            Try
+                File.Delete(SourceDateiname)
+            Catch ex As IOException
+            Catch ex As UnauthorizedAccessException
+            End Try
+        End If
 
         BODrawProgress(Panel_Progressbar, 1, Color.DeepSkyBlue, Color.DodgerBlue, 20, 1, "download", "")
         Warte(0.2)
@@ -54,12 +60,11 @@ Public Class FRM_Update
 
 
     Private Sub Frm_update_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Call SetSprache()
-
         Label_Titel.Text = "Downloading update of GARBENIX.uno."
         Label_Text.Text = "Please wait until the Update Files has been downloaded." & vbNewLine &
                           "The Installation starts automatically." & vbNewLine &
                           "If Windows security messages appear - please confirm them positively."
+        Call SetSprache()
         BODrawProgress(Panel_Progressbar, 0, Color.DeepSkyBlue, Color.DodgerBlue, 20, 1, "prepare", "")
 
         SchonDagewesen = False
@@ -83,6 +88,10 @@ Public Class FRM_Update
     End Sub
 
     Private Sub Client_DownloadCompleted(sender As Object, e As AsyncCompletedEventArgs)
+        If e.Cancelled OrElse e.Error IsNot Nothing Then
+            MessageBox.Show("Download Error." & vbNewLine & If(e.Error IsNot Nothing, e.Error.Message, ""), "Update error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Call BODrawProgress(Panel_Progressbar, 100, Color.DeepSkyBlue, Color.DodgerBlue, 20, 1, "complete", "")
         Call Warte(0.2)
         Dim Destination As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "_GARBENIX.uno_Setup.exe")
