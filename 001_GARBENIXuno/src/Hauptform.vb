@@ -238,8 +238,8 @@ Partial Public Class Hauptform
             If My.Settings.GOE_IP <> "" Then AppUploadTimerIntervall = 4 Else AppUploadTimerIntervall = 24
         End If
         AppUploadtimer = AppUploadtimer + 1
-        ' Cycles 0 to 4, so the upload at value 1 starts once every five ticks.
-        If AppUploadtimer > 4 Then AppUploadtimer = 0 '60 sec
+        ' Cycles 0 to the upload interval, so the upload at value 1 starts once per cycle.
+        If AppUploadtimer > AppUploadTimerIntervall Then AppUploadtimer = 0 '60 sec
 
         ' The wifi signal is refreshed twice per cycle, at slots 0 and 5.
         If Zehnertimer = 0 Or Zehnertimer = 5 Then ShowWifiEmpfang()
