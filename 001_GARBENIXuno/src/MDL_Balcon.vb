@@ -13,6 +13,7 @@ Module MDL_Balcon
         ' Reset before each plant. Only device 13 writes a battery charge, so any other device
         ' type leaves 0 in its SOC slot rather than the previous plant's value.
         Balcony_TempSOC = 0
+        WebserverMessage = ""
         ' When this plant is not configured, Balcony1_DCPower keeps whatever value it already had,
         ' and only the threshold check below touches it.
         If My.Settings.BalconiIP1 <> "" And My.Settings.BalconyDevice1 > 0 Then Balcony1_DCPower = ErmittleBalkonKraftwerksErtrag_Generell(My.Settings.BalconiIP1, My.Settings.BalconyDevice1) / 1000
@@ -24,11 +25,13 @@ Module MDL_Balcon
         ' 8 store the raw response, which counts only if that text itself starts with "Device".
         If WebserverMessage.StartsWith("Device") Then BalkonFehler = True
         Balcony_TempSOC = 0
+        WebserverMessage = ""
         If My.Settings.BalconiIP2 <> "" And My.Settings.BalconyDevice2 > 0 Then Balcony2_DCPower = ErmittleBalkonKraftwerksErtrag_Generell(My.Settings.BalconiIP2, My.Settings.BalconyDevice2) / 1000
         If Balcony2_DCPower * 1000 <= My.Settings.SHOWBALCONYFROMWATT Then Balcony2_DCPower = 0
         Balcony_SOC(2) = Balcony_TempSOC
         If WebserverMessage.StartsWith("Device") Then BalkonFehler = True
         Balcony_TempSOC = 0
+        WebserverMessage = ""
         If My.Settings.BalconiIP3 <> "" And My.Settings.BalconyDevice3 > 0 Then Balcony3_DCPower = ErmittleBalkonKraftwerksErtrag_Generell(My.Settings.BalconiIP3, My.Settings.BalconyDevice3) / 1000
         If Balcony3_DCPower * 1000 <= My.Settings.SHOWBALCONYFROMWATT Then Balcony3_DCPower = 0
         Balcony_SOC(3) = Balcony_TempSOC
@@ -334,9 +337,9 @@ Module MDL_Balcon
             StartPos = InStr(StrAnfang, ",")
             Dim powervalue As Double
             StrLaenge = Trim(Left(StrAnfang, StartPos - 1))
-            ' The conversion below follows the current culture, so the comma reads as the decimal
-            ' separator only where the culture uses one.
-            StrLaenge = StrLaenge.Replace(".", ",")
+            ' The conversion below follows the current culture, so the dot is replaced by that
+            ' culture's decimal separator.
+            StrLaenge = StrLaenge.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             powervalue = StrLaenge
             If powervalue < 0 Then powervalue = powervalue * -1
             Return powervalue
