@@ -115,6 +115,8 @@ Module MDL_EPEX
             dict = js.Deserialize(Of Dictionary(Of Object, Object))(values(i))
             startDate = New DateTime(1970, 1, 1).AddMilliseconds(CLng(dict("start_timestamp")))
             EndDate = New DateTime(1970, 1, 1).AddMilliseconds(CLng(dict("end_timestamp")))
+            ' Only this year's hours in local time, UTC + 1 + SommerZeitPlus, fill this year's slots.
+            If startDate.AddHours(1 + SommerZeitPlus).Year <> Year(Now) Then Continue For
 
             ' 2 January 05:00 with SommerZeitPlus 0 gives 2*24+5+1 = 54. The highest slot, 31
             ' December 23:00 in a leap year, is 8808 plus SommerZeitPlus.
@@ -176,13 +178,13 @@ Module MDL_EPEX
 
     Public Sub BerechneEPEXRanking()
 
-        Dim pointer As Integer = 0
+        Dim pointer As Integer = 24
         Dim AverageSum As Double
         Dim average As Double
         Dim Stunde As Integer
 
-        ' 366 blocks of 24 from index 0 cover slots 0 to 8783. Hours above the day's average start
-        ' at 100, the rest at 7; a negative price gives 1.
+        ' 366 blocks of 24 from index 24, day 1, cover slots 24 to 8807. Hours above the day's
+        ' average start at 100, the rest at 7; a negative price gives 1.
         For tag = 1 To 366
 
             AverageSum = 0
