@@ -4,6 +4,7 @@ Module MDL_Fronius
 
     Public Global_Fronius_rel_Autonomy As Double
     Public Global_Fronius_rel_SelfConsumption As Double
+    Private Fronius_Hauslast_Basis As Double
 
     ''' <summary>
     ''' Polls only inverters whose address setting is non-empty, then sums all three. A skipped or
@@ -12,6 +13,7 @@ Module MDL_Fronius
     Sub HoleAlleDatenVonFronius()
         ' Inverter 1 must be read first: with FRONIUSLOAD = 1, inverters 2 and 3 add their PV
         ' power to the house load that inverter 1 sets in the same cycle.
+        If My.Settings.FRONIUSLOAD = 1 Then Inverter_Hauslast = Fronius_Hauslast_Basis
         If My.Settings.InverterIP1 <> "" Then HoleDatenVonFroniusAPI_1()
         If My.Settings.InverterIP2 <> "" Then HoleDatenVonFroniusAPI_2()
         If My.Settings.InverterIP3 <> "" Then HoleDatenVonFroniusAPI_3()
@@ -87,6 +89,7 @@ Module MDL_Fronius
 
         ' Both are negated after scaling, e.g. P_Load -800 gives 0.8.
         Inverter_Hauslast = dict("P_Load").ToString / 1000 * -1
+        Fronius_Hauslast_Basis = Inverter_Hauslast
         Batterieladeleistung = dict("P_Akku").ToString / 1000 * -1
         ' Read only when BackupMode appears in the Site object; otherwise FroniusBackupMode keeps
         ' its previous value.
@@ -109,10 +112,10 @@ Module MDL_Fronius
         strJSON = Right(web_string, web_string.Length - _startTZ - 4)
         _endTZ = InStr(strJSON, "}")
         ' Everything up to the next } is kept, so SOC must be the last member of its object. The
-        ' point then becomes a comma: 85.5 turns into 85,5.
+        ' point then becomes the culture's decimal separator: 85.5 turns into 85,5 in German.
         strJSON = Trim(Left(strJSON, _endTZ - 1))
         strJSON = strJSON.Replace("null", "0")
-        strJSON = strJSON.Replace(".", ",")
+        strJSON = strJSON.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
         Battery_SOC = strJSON
 
