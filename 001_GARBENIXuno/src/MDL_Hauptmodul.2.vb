@@ -134,7 +134,7 @@ Partial Module MDL_Hauptmodul
     End Sub
 
     Public Sub Warte(Sekunden As Double)
-        Dim startTime As Double = (DateTime.Now.ToOADate + (Sekunden / 100000))
+        Dim startTime As Double = (DateTime.Now.ToOADate + (Sekunden / 86400))
         Do While DateTime.Now.ToOADate < startTime
             Threading.Thread.Sleep(1)
             Application.DoEvents()
@@ -365,8 +365,8 @@ Partial Module MDL_Hauptmodul
                         WertByte(2) = Array(i + 4)
                         WertByte(3) = Array(i + 3)
                         WertZahl2 = BitConverter.ToInt32(WertByte, 0)
-                        If WertZahl2 > 150000 Then WertZahl2 = 0
                         If IstNaN(WertZahl2) = True Then WertZahl2 = 0 Else WertZahl2 = WertZahl2 / 10
+                        If WertZahl2 > 150000 Then WertZahl2 = 0
                     End If
 
                     If WertZahl2 > 0 Then Inverter1_Grid = WertZahl2 / 1000 Else If WertZahl > 0 Then Inverter1_Grid = (WertZahl / 1000) * -1 Else Inverter1_Grid = 0
