@@ -357,7 +357,7 @@ Partial Module MDL_Hauptmodul
                     ' above scans the same day's block, 768 to 791 in this example.
                     Dim e As Integer = (Now.DayOfYear * 24) + Now.Hour
 
-                    BatteryLog("Höchstwert: " & TageshochPreis.ToString & " | Ab Spanne: " & My.Settings.EPEXRankingMinPriceSpan.ToString & " | Aktuelle Spanne: " & (TageshochPreis - EPEX(e).marketprice).ToString & " | Marktpreis Stunde:" & EPEX(TageshochpreisStundeab).marketprice.ToString)
+                    BatteryLog("Höchstwert: " & TageshochPreis.ToString & " | Ab Spanne: " & My.Settings.EPEXRankingMinPriceSpan.ToString & " | Aktuelle Spanne: " & (TageshochPreis - EPEX(e).marketprice).ToString & " | Marktpreis Stunde:" & EPEX(e).marketprice.ToString)
                     ' Charging from the grid is considered only if all of these hold: the current
                     ' hour ranks below the threshold, the ranking is neither 0 nor 100, the SOC is
                     ' below the configured maximum, and the day's peak exceeds the current price
@@ -444,7 +444,8 @@ Partial Module MDL_Hauptmodul
                 GARBENIXMiniDatenAuswerten(Response)
                 NWC.Dispose()
 
-            Catch
+            Catch ex As Exception
+                ErrorLog("GARBENIX.mini on " & My.Settings.InverterIP1 & " - " & ex.Message)
                 NWC.Dispose()
             End Try
             Thread.Sleep(5000)
@@ -477,7 +478,10 @@ Partial Module MDL_Hauptmodul
                 WallboxSchaltCounter += 1
                 If WallboxSchaltCounter > 7 Then WallboxSchaltCounter = 0
 
-            Catch
+            Catch ex As Exception
+                ErrorLog("Wallbox - " & ex.Message)
+                WallboxSchaltCounter += 1
+                If WallboxSchaltCounter > 7 Then WallboxSchaltCounter = 0
                 NWC.Dispose()
             End Try
             Thread.Sleep(5000)
