@@ -143,7 +143,8 @@ Partial Module MDL_Hauptmodul
             SpeichereSmartHome()
         Else
             Dim fs As New FileStream(pfad, FileMode.Open, FileAccess.Read)
-            SmartHomeButtons = Deserialize(Of SmartHomeButtonsStruct())(fs)
+            Dim geladeneButtons As SmartHomeButtonsStruct() = Deserialize(Of SmartHomeButtonsStruct())(fs)
+            If geladeneButtons IsNot Nothing Then SmartHomeButtons = geladeneButtons
             fs.Dispose()
         End If
     End Sub
@@ -190,7 +191,8 @@ Partial Module MDL_Hauptmodul
             SpeichereSurePlus()
         Else
             Dim fs As New FileStream(pfad, FileMode.Open, FileAccess.Read)
-            Sureplus = Deserialize(Of SurePlusStruct())(fs)
+            Dim geladenesSureplus As SurePlusStruct() = Deserialize(Of SurePlusStruct())(fs)
+            If geladenesSureplus IsNot Nothing Then Sureplus = geladenesSureplus
             fs.Dispose()
         End If
     End Sub
