@@ -166,15 +166,21 @@ Partial Module MDL_Hauptmodul
             oRequest.Method = "GET"
 
             Dim oResponse As System.Net.WebResponse = oRequest.GetResponse()
+            Try
 
-            Dim sr As System.IO.StreamReader = New System.IO.StreamReader(oResponse.GetResponseStream())
+                Dim sr As System.IO.StreamReader = New System.IO.StreamReader(oResponse.GetResponseStream())
 
-            Dim bmp As Image = Image.FromStream(sr.BaseStream)
+                Dim bmp As Image
+                Using srcImg As Image = Image.FromStream(sr.BaseStream)
+                    bmp = New Bitmap(srcImg)
+                End Using
 
-            sr.Close()
-            oResponse.Close()
+                sr.Close()
 
-            Return bmp
+                Return bmp
+            Finally
+                oResponse.Close()
+            End Try
         Catch ex As Exception
             Return Nothing
         End Try
