@@ -211,10 +211,10 @@ Partial Module MDL_Hauptmodul
 
                 If BezugInWatt > 150000 Then BezugInWatt = 0
 
-                If BezugInWatt > 0 Then Inverter_Grid = BezugInWatt / 1000
+                If BezugInWatt > 0 Then Inverter_Grid = BezugInWatt / 1000 Else If Not BGW_SMAMulticast.IsBusy Then Inverter_Grid = 0
                 ' Feed-in is assigned last, so it wins when both registers are positive. For
-                ' example, 1500 W feed-in gives -1.5 kW. If both are 0, Inverter_Grid keeps its
-                ' previous value.
+                ' example, 1500 W feed-in gives -1.5 kW. If both are 0, Inverter_Grid becomes 0,
+                ' unless the multicast fallback is running, which then supplies the value.
                 If NEBezugInWatt > 0 Then Inverter_Grid = (NEBezugInWatt * -1) / 1000
 
             End If
@@ -410,7 +410,7 @@ Partial Module MDL_Hauptmodul
 
                 '=== Battery temperature Temperature at the battery temperature probe
                 SMA_BatterieTemperature = MBUS_HoleI32(ModBusID, 30849, True)
-                If IstNaN(SMA_BatterieTemperature) Or SMA_BatterieTemperature > 100 Then SMA_BatterieTemperature = 0 Else SMA_BatterieTemperature /= 10
+                If IstNaN(SMA_BatterieTemperature) Or SMA_BatterieTemperature > 1000 Then SMA_BatterieTemperature = 0 Else SMA_BatterieTemperature /= 10
 
                 '=== Battery voltage
                 SMA_BatterieSpannungV = MBUS_HoleUI32(ModBusID, 30851, True)
