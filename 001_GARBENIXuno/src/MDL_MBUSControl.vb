@@ -255,13 +255,15 @@ Read1:
 
     ''' <summary>
     ''' Writes 2 to register 47086 on the battery unit, while BatterieModusAufTOUStellen writes 5 to
-    ''' the same register. The write result is not checked.
+    ''' the same register. The one-time flag is cleared only when the write succeeds.
     ''' </summary>
     Public Sub BatterieModusAufMaximalenEigenverbrauchStellen()
         Dim ok As Boolean
         ok = MBUSWriteUINT16(My.Settings.ModbusIDBattSM, 47086, 2)
-        ' This flag is cleared even when the write failed.
-        BatterieModusEinmaligAusschalten = False
+        ' This flag is cleared only when the write succeeded.
+        If ok Then
+            BatterieModusEinmaligAusschalten = False
+        End If
     End Sub
     Public Sub BatterieModusAufTOUStellen()
         Dim ok As Boolean
