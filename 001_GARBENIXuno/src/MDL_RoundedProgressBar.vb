@@ -39,7 +39,7 @@ Module MDL_RoundedProgressBar
         If Percentage < 0 Then Percentage = 0
 
         'Erzeuge Grafikobjekt
-        Dim TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
+        Using TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
         Dim rect As New Rectangle(0, 0, DestPanel.Width, DestPanel.Height)
         ' The ring is inset by BarWidth on each side, so a 100x100 panel with BarWidth 4 gives
         ' 4,4,92,92. The pen is centred on this outline.
@@ -79,7 +79,11 @@ Module MDL_RoundedProgressBar
                             ' Angle 0 makes the gradient horizontal across the whole panel, with
                             ' BarColor1 on the left.
                             Dim LinBrush As New Drawing2D.LinearGradientBrush(rect, BarColor1, BarColor2, 0.0F)
-                            TargetCanvas.DrawPath(New Pen(LinBrush, BarWidth), path)
+                            Using pathPen As New Pen(LinBrush, BarWidth)
+                                TargetCanvas.DrawPath(pathPen, path)
+                            End Using
+                            LinBrush.Dispose()
+                            path.Dispose()
                             System.Threading.Thread.Sleep(Smoothlevel)
                         Next
 
@@ -93,7 +97,11 @@ Module MDL_RoundedProgressBar
                             path.AddArc(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth, -90, Sweep)
 
                             Dim LinBrush As New Drawing2D.LinearGradientBrush(rect, BarColor1, BarColor2, 0.0F)
-                            TargetCanvas.DrawPath(New Pen(LinBrush, BarWidth), path)
+                            Using pathPen As New Pen(LinBrush, BarWidth)
+                                TargetCanvas.DrawPath(pathPen, path)
+                            End Using
+                            LinBrush.Dispose()
+                            path.Dispose()
                             System.Threading.Thread.Sleep(Smoothlevel)
                         Next
 
@@ -118,7 +126,11 @@ Module MDL_RoundedProgressBar
                     path.AddArc(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth, -90, Sweep)
 
                     Dim LinBrush As New Drawing2D.LinearGradientBrush(rect, BarColor1, BarColor2, 0.0F)
-                    TargetCanvas.DrawPath(New Pen(LinBrush, BarWidth), path)
+                    Using pathPen As New Pen(LinBrush, BarWidth)
+                        TargetCanvas.DrawPath(pathPen, path)
+                    End Using
+                    LinBrush.Dispose()
+                    path.Dispose()
 
                 End Using
             End Using
@@ -151,21 +163,25 @@ Module MDL_RoundedProgressBar
             ' for 28 px text.
             Bild = New Point(CInt(rectI.Left + rectI.Width / 2 - textSize.Width / 2), CInt(rectI.Top + rectI.Height / 2 - textSize.Height / 2) - CInt(dropdwnval / 7))
             ' The background is padded 10 px on each side so that wider old text is erased.
-            TargetCanvas.FillRectangle(New SolidBrush(DestPanel.BackColor), New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
+            Using backBrush As New SolidBrush(DestPanel.BackColor), foreBrush As New SolidBrush(DestPanel.ForeColor)
+            TargetCanvas.FillRectangle(backBrush, New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
             If StattProzente <> "nothing" Then
-                TargetCanvas.DrawString(perText, DestPanel.Font, New SolidBrush(DestPanel.ForeColor), Bild)
+                TargetCanvas.DrawString(perText, DestPanel.Font, foreBrush, Bild)
             End If
             ' The subtitle font is a third of the panel's font size.
-            Dim fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
+            Using fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
 
             Dim xTitle As Single = (DestPanel.Width - TargetCanvas.MeasureString(SubTitle, fntttl).Width) / 2
 
 
             ' The subtitle starts 5 px above the bottom of the main text, and its background
             ' extends 20 px further on each side.
-            TargetCanvas.FillRectangle(New SolidBrush(DestPanel.BackColor), New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
-            TargetCanvas.DrawString(SubTitle, fntttl, New SolidBrush(DestPanel.ForeColor), New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            TargetCanvas.FillRectangle(backBrush, New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            TargetCanvas.DrawString(SubTitle, fntttl, foreBrush, New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            End Using
+            End Using
         End If
+        End Using
         ' Settings are saved only after drawing, so an exception above leaves the previous
         ' settings in place.
         Back_BarColor1 = BarColor1
@@ -199,7 +215,8 @@ Module MDL_RoundedProgressBar
         If Percentage < 0 Then Percentage = 0
 
         'Erzeuge Grafikobjekt
-        Dim TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
+        Dim MainBarWidth As Integer = BarWidth
+        Using TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
         Dim rect As New Rectangle(0, 0, DestPanel.Width, DestPanel.Height)
         Dim rectI As New Rectangle(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth)
         Dim Sweep As Single = CSng(3.6 * Percentage)
@@ -219,7 +236,11 @@ Module MDL_RoundedProgressBar
                 path.AddArc(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth, -90, Sweep)
 
                 Dim LinBrush As New Drawing2D.LinearGradientBrush(rect, BarColor1, BarColor2, 0.0F)
-                TargetCanvas.DrawPath(New Pen(LinBrush, BarWidth), path)
+                Using pathPen As New Pen(LinBrush, BarWidth)
+                    TargetCanvas.DrawPath(pathPen, path)
+                End Using
+                LinBrush.Dispose()
+                path.Dispose()
 
             End Using
         End Using
@@ -245,16 +266,19 @@ Module MDL_RoundedProgressBar
             End If
             dropdwnval = CInt(textSize.Height)
             Bild = New Point(CInt(rectI.Left + rectI.Width / 2 - textSize.Width / 2), CInt(rectI.Top + rectI.Height / 2 - textSize.Height / 2) - CInt(dropdwnval / 7))
-            TargetCanvas.FillRectangle(New SolidBrush(DestPanel.BackColor), New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
+            Using backBrush As New SolidBrush(DestPanel.BackColor), foreBrush As New SolidBrush(DestPanel.ForeColor)
+            TargetCanvas.FillRectangle(backBrush, New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
             If StattProzente <> "nothing" Then
-                TargetCanvas.DrawString(perText, DestPanel.Font, New SolidBrush(DestPanel.ForeColor), Bild)
+                TargetCanvas.DrawString(perText, DestPanel.Font, foreBrush, Bild)
             End If
-            Dim fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
+            Using fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
 
             Dim xTitle As Single = (DestPanel.Width - TargetCanvas.MeasureString(SubTitle, fntttl).Width) / 2
 
-            TargetCanvas.FillRectangle(New SolidBrush(DestPanel.BackColor), New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
-            TargetCanvas.DrawString(SubTitle, fntttl, New SolidBrush(DestPanel.ForeColor), New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            TargetCanvas.FillRectangle(backBrush, New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            TargetCanvas.DrawString(SubTitle, fntttl, foreBrush, New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
+            End Using
+            End Using
         End If
 
         If Percentage1 > 100 Then Percentage1 = 100
@@ -280,15 +304,20 @@ Module MDL_RoundedProgressBar
                 path.AddArc(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth, -90, Sweep)
 
                 Dim LinBrush As New Drawing2D.LinearGradientBrush(rect, Color.Orange, Color.OrangeRed, 0.0F)
-                TargetCanvas.DrawPath(New Pen(LinBrush, BarWidth), path)
+                Using pathPen As New Pen(LinBrush, BarWidth)
+                    TargetCanvas.DrawPath(pathPen, path)
+                End Using
+                LinBrush.Dispose()
+                path.Dispose()
 
             End Using
+        End Using
         End Using
 
         Back_BarColor1 = BarColor1
         Back_Barcolor2 = BarColor2
-        ' The quartered width is stored, so a following call with BarWidth 0 reuses it.
-        Back_BarWidth = BarWidth
+        ' The main ring's width is stored, so a following call with BarWidth 0 reuses it.
+        Back_BarWidth = MainBarWidth
         Back_Percentage = Percentage
         Back_Subtitle = SubTitle
 
