@@ -124,8 +124,8 @@ Module MDL_Wallbox
         ' Both times are today at the HH:mm settings. STOPTIME holds the window start and
         ' STARTTIME its end. When TIMEFROM is later than TIMETO, no moment lies inside the window,
         ' so every mode stays off.
-        Dim GOE_STOPTIME_AS_DATE As DateTime = DateTime.Parse(Now.ToString("dd.MM.yyyy ") + My.Settings.GOE_TIMEFROM + ":00")
-        Dim GOE_STARTTIME_AS_DATE As DateTime = DateTime.Parse(Now.ToString("dd.MM.yyyy ") + My.Settings.GOE_TIMETO + ":59")
+        Dim GOE_STOPTIME_AS_DATE As DateTime = DateTime.Parse(Now.ToString("yyyy-MM-dd ", System.Globalization.CultureInfo.InvariantCulture) + My.Settings.GOE_TIMEFROM + ":00", System.Globalization.CultureInfo.InvariantCulture)
+        Dim GOE_STARTTIME_AS_DATE As DateTime = DateTime.Parse(Now.ToString("yyyy-MM-dd ", System.Globalization.CultureInfo.InvariantCulture) + My.Settings.GOE_TIMETO + ":59", System.Globalization.CultureInfo.InvariantCulture)
 
         Select Case My.Settings.GOE_DATASOURCE
 
