@@ -135,6 +135,7 @@ Module MDL_Webserver
                 End Try
             Next
         Catch ex As HttpListenerException
+            WebserverMessage = "Web server error: " + ex.Message
         Finally
             fieldListener.Close()
         End Try
