@@ -33,7 +33,12 @@ Public Class DialogCatcher
             Else
                 Texts.Add(f.Text & vbLf & String.Join(vbLf, f.Controls.OfType(Of Label).Select(Function(l) l.Text)))
             End If
-            f.DialogResult = Antwort
+            ' A file dialog takes OK only from its own button, as a user gives it.
+            If Antwort = DialogResult.OK AndAlso f.GetType().DeclaringType Is GetType(CommonDialog) Then
+                f.AcceptButton.PerformClick()
+            Else
+                f.DialogResult = Antwort
+            End If
         Next
     End Sub
 

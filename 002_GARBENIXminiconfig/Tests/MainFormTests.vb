@@ -73,6 +73,10 @@ Public Class MainFormTests
         form.Button_MenueFronius.PerformClick()
         form.TextBox_FroniusIP.Text = "127.0.0.1"
         form.SaveFileDialog1.FileName = Path.GetFullPath("sd-card.txt")
+        Using New DialogCatcher(DialogResult.Cancel)
+            form.Button_Save.PerformClick()
+        End Using
+        Assert.False(File.Exists("sd-card.txt"))
         Using New DialogCatcher
             form.Button_Save.PerformClick()
         End Using

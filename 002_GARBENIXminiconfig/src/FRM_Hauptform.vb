@@ -20,7 +20,7 @@ Partial Public Class FRM_Hauptform
         ZeigeDatenInForm()
         ' Sets the initial mode to Huawei. ErstelleConfig depends on this button's highlight
         ' color.
-        Button_MenueHuawei.PerformClick()
+        Button_MenueHuawei_Click(Button_MenueHuawei, EventArgs.Empty)
     End Sub
 
     Private Sub Panel_Huawei_Paint(sender As Object, e As PaintEventArgs) Handles Panel_Huawei.Paint
@@ -368,7 +368,7 @@ Partial Public Class FRM_Hauptform
         SchreibeTempConfig()
         ' The default name in the dialog comes from the menu click: config.txt for Huawei,
         ' f_config.txt for Fronius.
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The file written below is the RichTextBox content, so ErstelleConfig has to run before
         ' SaveFile. It reads the form again, after the dialog has closed.
         ErstelleConfig()
