@@ -33,7 +33,7 @@ Public Class RendaLia
             symKey.Mode = CipherMode.ECB
             Dim encryptor As ICryptoTransform = symKey.CreateEncryptor()
             Dim byteEncrypted() As Byte
-            byteEncrypted = ASCIIEncoding.ASCII.GetBytes(sOriginal)
+            byteEncrypted = Encoding.UTF8.GetBytes(sOriginal)
             sNew = Convert.ToBase64String(encryptor.TransformFinalBlock(byteEncrypted, 0, byteEncrypted.Length))
             Return sNew
         Catch ex As Exception
@@ -65,7 +65,7 @@ Public Class RendaLia
             symKey.Mode = CipherMode.ECB
             Dim decryptor As ICryptoTransform = symKey.CreateDecryptor()
             byteDecrypted = Convert.FromBase64String(sOriginal)
-            sNew = ASCIIEncoding.ASCII.GetString(decryptor.TransformFinalBlock(byteDecrypted, 0, byteDecrypted.Length))
+            sNew = Encoding.UTF8.GetString(decryptor.TransformFinalBlock(byteDecrypted, 0, byteDecrypted.Length))
 
             Return sNew
         Catch ex As Exception
@@ -151,8 +151,8 @@ Public Class RendaLia
             'Read out parameters
             Dim aParameters() As String = sControlString.Split(Convert.ToChar(","))
             For i As Integer = 0 To aParameters.Count - 1
-                If aParameters(i).Contains("htemp=") Then dRoomTemp = Replace(aParameters(i).Replace("htemp=", ""), ".", ",")
-                If aParameters(i).Contains("otemp=") Then dOutTemp = Replace(aParameters(i).Replace("otemp=", ""), ".", ",")
+                If aParameters(i).Contains("htemp=") Then dRoomTemp = CInt(Double.Parse(aParameters(i).Replace("htemp=", ""), System.Globalization.CultureInfo.InvariantCulture))
+                If aParameters(i).Contains("otemp=") Then dOutTemp = CInt(Double.Parse(aParameters(i).Replace("otemp=", ""), System.Globalization.CultureInfo.InvariantCulture))
             Next
             'OK
             Return ""
@@ -196,7 +196,7 @@ Public Class RendaLia
                 If aParameters(i).Contains("pow=") Then dPower = Replace(aParameters(i).Replace("pow=", ""), ".", ",")
                 If aParameters(i).Contains("mode=") And Not aParameters(i).Contains("b_mode=") Then dOperatingMode = Replace(aParameters(i).Replace("mode=", ""), ".", ",")
                 If aParameters(i).Contains("f_dir=") And Not aParameters(i).Contains("b_f_dir=") Then dSwingmode = Replace(aParameters(i).Replace("f_dir=", ""), ".", ",")
-                If aParameters(i).Contains("stemp=") And Not aParameters(i).Contains("b_stemp=") And Not aParameters(i).Contains("--") Then dTemperature = Replace(aParameters(i).Replace("stemp=", ""), ".", ",")
+                If aParameters(i).Contains("stemp=") And Not aParameters(i).Contains("b_stemp=") And Not aParameters(i).Contains("--") Then dTemperature = CInt(Double.Parse(aParameters(i).Replace("stemp=", ""), System.Globalization.CultureInfo.InvariantCulture))
                 If aParameters(i).Contains("f_rate=") And Not aParameters(i).Contains("b_f_rate=") Then
                     'Low end fanspeed needs to be transformed (A => 1, B => 2, ...)
                     sFanspeed = aParameters(i).Replace("f_rate=", "")
@@ -259,8 +259,8 @@ Public Class RendaLia
             Dim hCall As System.Net.HttpWebRequest = System.Net.WebRequest.Create(sRemoteURL)
             hCall.Timeout = iTimeout
             hCall.ReadWriteTimeout = iTimeout
-            Dim hResponse As System.Net.WebResponse = hCall.GetResponse()
-            Dim hStream As Stream = hResponse.GetResponseStream
+            Using hResponse As System.Net.WebResponse = hCall.GetResponse()
+            Using hStream As Stream = hResponse.GetResponseStream
             Dim aBytes As [Byte]() : ReDim aBytes(1000)
             Dim sTemp As List(Of Byte) = New List(Of Byte)
             Dim iLength As Integer = hStream.Read(aBytes, 0, aBytes.Length)
@@ -275,6 +275,8 @@ Public Class RendaLia
             hResponse.Close() : hStream.Close()
             Dim sResult As String = System.Text.Encoding.UTF8.GetString(sTemp.ToArray())
             Return sResult
+            End Using
+            End Using
         Catch ex As Exception
             If ex.Message.Contains("500") Then
                 Return "500"
