@@ -108,9 +108,9 @@ Module mdl_hauptmodul
         Dim dateinamekomplett As String = "tempsim.dat"
         ' A missing file leaves SimDaten unchanged. Other read errors reach the caller.
         If File.Exists(dateinamekomplett) = True Then
-            Dim file_stream1 As New FileStream(dateinamekomplett, FileMode.Open, FileAccess.Read)
-            SimDaten = Deserialize(Of SIM_struct())(file_stream1)
-            file_stream1.Dispose()
+            Using file_stream1 As New FileStream(dateinamekomplett, FileMode.Open, FileAccess.Read)
+                SimDaten = Deserialize(Of SIM_struct())(file_stream1)
+            End Using
         End If
     End Sub
     ''' <summary>
@@ -132,9 +132,9 @@ Module mdl_hauptmodul
     Public Sub LadeTempConfig()
         Try
             Dim dateinamekomplett As String = "tempconfig.dat"
-            Dim file_stream1 As New FileStream(dateinamekomplett, FileMode.Open, FileAccess.Read)
-            ConfigDaten = Deserialize(Of Config_struct())(file_stream1)
-            file_stream1.Dispose()
+            Using file_stream1 As New FileStream(dateinamekomplett, FileMode.Open, FileAccess.Read)
+                ConfigDaten = Deserialize(Of Config_struct())(file_stream1)
+            End Using
         Catch
         End Try
     End Sub
