@@ -1,5 +1,5 @@
 Public Class CLS_Monitor
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     Private Const HWND_BROADCAST As Long = &HFFFF
     Private Const WM_SYSCOMMAND As Long = &H112
     Private Const SC_MONITORPOWER As Long = &HF170

@@ -152,10 +152,10 @@ uint32_t GetIpNetTable(uint8_t *table, uint32_t *size, int order)
 
 /* user32: no Win32 window messages exist here; only the monitor power command (WM_SYSCOMMAND,
    SC_MONITORPOWER, 2 = off) is carried out, as the X server's screen saver; input ends it. */
-long long SendMessageA(long long hwnd, long long msg, long long wparam, void *lparam)
+intptr_t SendMessageA(void *hwnd, unsigned int msg, intptr_t wparam, intptr_t lparam)
 {
     void *x, *dpy;
-    if (msg != 0x112 || wparam != 0xF170 || (intptr_t)lparam != 2 || !(x = dlopen("libX11.so.6", RTLD_NOW))) return 0;
+    if (msg != 0x112 || wparam != 0xF170 || lparam != 2 || !(x = dlopen("libX11.so.6", RTLD_NOW))) return 0;
     if ((dpy = ((void *(*)(const char *))dlsym(x, "XOpenDisplay"))(NULL))) {
         ((int (*)(void *, int))dlsym(x, "XForceScreenSaver"))(dpy, 1);
         ((int (*)(void *))dlsym(x, "XCloseDisplay"))(dpy);
