@@ -232,8 +232,8 @@ Partial Module MDL_Hauptmodul
 
                 If Sureplus(i).AllowedFrom.Length <> 5 Then Sureplus(i).AllowedFrom = "00:00"
                 If Sureplus(i).AllowedTo.Length <> 5 Then Sureplus(i).AllowedTo = "23:59"
-                erlaubtVon = DateTime.Parse(Now.ToString("dd.MM.yyyy ") & Sureplus(i).AllowedFrom & ":00")
-                erlaubtBis = DateTime.Parse(Now.ToString("dd.MM.yyyy ") & Sureplus(i).AllowedTo & ":59")
+                erlaubtVon = DateTime.Parse(Now.ToString("yyyy-MM-dd ", Globalization.CultureInfo.InvariantCulture) & Sureplus(i).AllowedFrom & ":00", Globalization.CultureInfo.InvariantCulture)
+                erlaubtBis = DateTime.Parse(Now.ToString("yyyy-MM-dd ", Globalization.CultureInfo.InvariantCulture) & Sureplus(i).AllowedTo & ":59", Globalization.CultureInfo.InvariantCulture)
 
                 If (Now < erlaubtVon Or Now > erlaubtBis) And My.Settings.DISABLESUREPLUSSOUTSIDETIMES = 1 Then Continue For
                 If Now < erlaubtVon Or Now > erlaubtBis Then Sureplus(i).IstEingeschaltet = False
