@@ -79,11 +79,12 @@ reg 3 30771 u32 35120
 reg 3 30845 u32 85
 reg 3 31393 u32 0
 reg 3 31395 u32 1500
-reg 3 30953 i32 452")
+reg 3 30953 i32 452
+reg 3 30849 i32 253")
             S.ModbusPort = g.ModbusPort : S.Strings1 = 1 : S.RecordStringData = True : S.Datenquelle = 5
             HoleSMAModbusDaten(S.InverterIP1, 3, 1)
             Assert.Equal({4, 3.8, 1.2, 2.6, 12.5, 4600.069, 85, -1.5}, R(Inverter_DCPower, Inverter_ActivePower, Inverter_Grid, Inverter_Hauslast, Yield_Today, Yield_Total, Battery_SOC, Batterieladeleistung))
-            Assert.Equal({351.2, 8.25, 45.2, 307}, R(RealTime_PV_u(1), RealTime_PV_i(1), SMA_Inverter_Temperature(1), SMA_Status_Inverter))
+            Assert.Equal({351.2, 8.25, 45.2, 307, 25.3}, R(RealTime_PV_u(1), RealTime_PV_i(1), SMA_Inverter_Temperature(1), SMA_Status_Inverter, SMA_BatterieTemperature))
         End Using
     End Sub
 
@@ -140,6 +141,14 @@ reg 2 32106 u32 9000")
             HoleAlleDatenVonFronius()
             Assert.Equal({4, 4, 2, 0.8, 1.2, 12.5, 4600.069, 85.5}, R(Inverter_DCPower, Inverter_ActivePower, Inverter_Grid, Inverter_Hauslast, Batterieladeleistung, Yield_Today, Yield_Total, Battery_SOC))
             Assert.Equal("normal", ModbusBatteryWorkingModeString)
+            ' With FRONIUSLOAD 1 inverter 2 adds its PV power to the house load of inverter 1; a
+            ' failing inverter 1 must not let that sum grow from cycle to cycle.
+            S.FRONIUSLOAD = 1 : S.InverterIP2 = g.Adresse
+            HoleAlleDatenVonFronius()
+            S.InverterIP1 = "http://" & g.Adresse & "/weg"
+            HoleAlleDatenVonFronius()
+            HoleAlleDatenVonFronius()
+            Assert.Equal(4.8, Math.Round(Inverter_Hauslast, 6))
         End Using
     End Sub
 
@@ -242,6 +251,8 @@ set /x5")
 
     <Fact>
     Sub Ueberschuss_unerreichbares_Geraet_zaehlt_Fehler()
+        ' The worker runs in the system culture; here one that puts the month first.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         ReDim Sureplus(35)
         Sureplus(1).IP = "127.0.0.1:" & FreierPort() : Sureplus(1).SurePlusMode = 4 : Sureplus(1).DeviceType = 1
         Sureplus(1).AllowedFrom = "" : Sureplus(1).AllowedTo = ""
