@@ -119,4 +119,5 @@ Partial Class Hauptform
     Friend WithEvents Pfeil2_TOU As PictureBox
     Friend WithEvents Pfeil1_TOU As PictureBox
     Friend WithEvents Label_ShowTemp As Label
+    Public WithEvents Image1 As PictureBox
 End Class

@@ -1,5 +1,0 @@
-Partial Class Hauptform
-    Inherits System.Windows.Forms.Form
-
-
-End Class
