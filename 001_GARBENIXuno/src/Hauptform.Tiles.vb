@@ -210,7 +210,7 @@ Partial Public Class Hauptform
                     ' avoids dividing by zero and leaves every bar at height 0.
                     If MaxDCPower = 0 Then MaxDCPower = 0.0001
 
-                    Dim xxx As Integer = ButtonDC.Width - 30
+                    Dim BalkenFlaecheBreite As Integer = ButtonDC.Width - 30
 
                     Dim Pos As New Drawing.Point
                     Dim PosY As Integer = 0
@@ -218,13 +218,13 @@ Partial Public Class Hauptform
                     ' 75, so it stays centred between the same margins.
                     If Settings.BatteryAvailable = False Then
                         PosY = 75
-                        xxx = xxx - 150
+                        BalkenFlaecheBreite = BalkenFlaecheBreite - 150
                     End If
                     ' With no inverter or balcony name set, AnzahlWR is 0, the Integer conversion
                     ' of the division throws, and the empty Catch ends painting after the title
-                    ' and image. Example: Width 930 with a battery gives xxx 900, and three
-                    ' sources give columns of 300 and bars of 290 pixels.
-                    Dim ZeilenBreite As Integer = xxx / AnzahlWR
+                    ' and image. Example: Width 930 with a battery gives BalkenFlaecheBreite 900,
+                    ' and three sources give columns of 300 and bars of 290 pixels.
+                    Dim ZeilenBreite As Integer = BalkenFlaecheBreite / AnzahlWR
                     Dim BalkenBreite As Integer = ZeilenBreite - 10
                     Dim BalkenHoeheMax As Integer = 150
 
