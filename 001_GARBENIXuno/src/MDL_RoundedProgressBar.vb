@@ -39,7 +39,7 @@ Module MDL_RoundedProgressBar
         If Percentage < 0 Then Percentage = 0
 
         'Erzeuge Grafikobjekt
-        Using TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
+        Dim TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
         Dim rect As New Rectangle(0, 0, DestPanel.Width, DestPanel.Height)
         ' The ring is inset by BarWidth on each side, so a 100x100 panel with BarWidth 4 gives
         ' 4,4,92,92. The pen is centred on this outline.
@@ -163,13 +163,14 @@ Module MDL_RoundedProgressBar
             ' for 28 px text.
             Bild = New Point(CInt(rectI.Left + rectI.Width / 2 - textSize.Width / 2), CInt(rectI.Top + rectI.Height / 2 - textSize.Height / 2) - CInt(dropdwnval / 7))
             ' The background is padded 10 px on each side so that wider old text is erased.
-            Using backBrush As New SolidBrush(DestPanel.BackColor), foreBrush As New SolidBrush(DestPanel.ForeColor)
+            Dim backBrush As New SolidBrush(DestPanel.BackColor)
+            Dim foreBrush As New SolidBrush(DestPanel.ForeColor)
             TargetCanvas.FillRectangle(backBrush, New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
             If StattProzente <> "nothing" Then
                 TargetCanvas.DrawString(perText, DestPanel.Font, foreBrush, Bild)
             End If
             ' The subtitle font is a third of the panel's font size.
-            Using fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
+            Dim fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
 
             Dim xTitle As Single = (DestPanel.Width - TargetCanvas.MeasureString(SubTitle, fntttl).Width) / 2
 
@@ -178,10 +179,11 @@ Module MDL_RoundedProgressBar
             ' extends 20 px further on each side.
             TargetCanvas.FillRectangle(backBrush, New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
             TargetCanvas.DrawString(SubTitle, fntttl, foreBrush, New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
-            End Using
-            End Using
+            fntttl.Dispose()
+            foreBrush.Dispose()
+            backBrush.Dispose()
         End If
-        End Using
+        TargetCanvas.Dispose()
         ' Settings are saved only after drawing, so an exception above leaves the previous
         ' settings in place.
         Back_BarColor1 = BarColor1
@@ -216,7 +218,7 @@ Module MDL_RoundedProgressBar
 
         'Erzeuge Grafikobjekt
         Dim MainBarWidth As Integer = BarWidth
-        Using TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
+        Dim TargetCanvas As Graphics = Graphics.FromHwnd(DestPanel.Handle)
         Dim rect As New Rectangle(0, 0, DestPanel.Width, DestPanel.Height)
         Dim rectI As New Rectangle(BarWidth, BarWidth, DestPanel.Width - BarWidth - BarWidth, DestPanel.Height - BarWidth - BarWidth)
         Dim Sweep As Single = CSng(3.6 * Percentage)
@@ -266,19 +268,21 @@ Module MDL_RoundedProgressBar
             End If
             dropdwnval = CInt(textSize.Height)
             Bild = New Point(CInt(rectI.Left + rectI.Width / 2 - textSize.Width / 2), CInt(rectI.Top + rectI.Height / 2 - textSize.Height / 2) - CInt(dropdwnval / 7))
-            Using backBrush As New SolidBrush(DestPanel.BackColor), foreBrush As New SolidBrush(DestPanel.ForeColor)
+            Dim backBrush As New SolidBrush(DestPanel.BackColor)
+            Dim foreBrush As New SolidBrush(DestPanel.ForeColor)
             TargetCanvas.FillRectangle(backBrush, New RectangleF(Bild.X - 10, Bild.Y, textSize.Width + 20, textSize.Height))
             If StattProzente <> "nothing" Then
                 TargetCanvas.DrawString(perText, DestPanel.Font, foreBrush, Bild)
             End If
-            Using fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
+            Dim fntttl As Font = New Font(DestPanel.Font.Name, DestPanel.Font.Size / 3, FontStyle.Regular)
 
             Dim xTitle As Single = (DestPanel.Width - TargetCanvas.MeasureString(SubTitle, fntttl).Width) / 2
 
             TargetCanvas.FillRectangle(backBrush, New RectangleF(xTitle - 20, Bild.Y + textSize.Height - 5, DestPanel.Width + 40 - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
             TargetCanvas.DrawString(SubTitle, fntttl, foreBrush, New RectangleF(xTitle, Bild.Y + textSize.Height - 5, DestPanel.Width - xTitle * 2, TargetCanvas.MeasureString(SubTitle, fntttl).Height))
-            End Using
-            End Using
+            fntttl.Dispose()
+            foreBrush.Dispose()
+            backBrush.Dispose()
         End If
 
         If Percentage1 > 100 Then Percentage1 = 100
@@ -312,7 +316,7 @@ Module MDL_RoundedProgressBar
 
             End Using
         End Using
-        End Using
+        TargetCanvas.Dispose()
 
         Back_BarColor1 = BarColor1
         Back_Barcolor2 = BarColor2
