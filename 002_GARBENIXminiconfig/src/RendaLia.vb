@@ -260,22 +260,22 @@ Public Class RendaLia
             hCall.Timeout = iTimeout
             hCall.ReadWriteTimeout = iTimeout
             Using hResponse As System.Net.WebResponse = hCall.GetResponse()
-            Using hStream As Stream = hResponse.GetResponseStream
-            Dim aBytes As [Byte]() : ReDim aBytes(1000)
-            Dim sTemp As List(Of Byte) = New List(Of Byte)
-            Dim iLength As Integer = hStream.Read(aBytes, 0, aBytes.Length)
-            '- Go through bytes
-            Do While iLength <> 0
-                For i As Integer = 0 To iLength - 1
-                    sTemp.Add(aBytes(i))
-                Next
-                iLength = hStream.Read(aBytes, 0, aBytes.Length)
-            Loop
-            '- Cut the IP-stuff, close and clean-up
-            hResponse.Close() : hStream.Close()
-            Dim sResult As String = System.Text.Encoding.UTF8.GetString(sTemp.ToArray())
-            Return sResult
-            End Using
+                Using hStream As Stream = hResponse.GetResponseStream
+                    Dim aBytes As [Byte]() : ReDim aBytes(1000)
+                    Dim sTemp As List(Of Byte) = New List(Of Byte)
+                    Dim iLength As Integer = hStream.Read(aBytes, 0, aBytes.Length)
+                    '- Go through bytes
+                    Do While iLength <> 0
+                        For i As Integer = 0 To iLength - 1
+                            sTemp.Add(aBytes(i))
+                        Next
+                        iLength = hStream.Read(aBytes, 0, aBytes.Length)
+                    Loop
+                    '- Cut the IP-stuff, close and clean-up
+                    hResponse.Close() : hStream.Close()
+                    Dim sResult As String = System.Text.Encoding.UTF8.GetString(sTemp.ToArray())
+                    Return sResult
+                End Using
             End Using
         Catch ex As Exception
             If ex.Message.Contains("500") Then
