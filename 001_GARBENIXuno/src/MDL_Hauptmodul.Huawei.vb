@@ -475,15 +475,13 @@ Partial Module MDL_Hauptmodul
 
                 End If
 
-                WallboxSchaltCounter += 1
-                If WallboxSchaltCounter > 7 Then WallboxSchaltCounter = 0
-
             Catch ex As Exception
                 ErrorLog("Wallbox - " & ex.Message)
-                WallboxSchaltCounter += 1
-                If WallboxSchaltCounter > 7 Then WallboxSchaltCounter = 0
                 NWC.Dispose()
             End Try
+            ' The counter advances after a failed pass too, so the switching slot comes round.
+            WallboxSchaltCounter += 1
+            If WallboxSchaltCounter > 7 Then WallboxSchaltCounter = 0
             Thread.Sleep(5000)
         Loop
 
