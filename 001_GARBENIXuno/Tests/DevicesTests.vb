@@ -107,6 +107,20 @@ reg 3 30849 i32 253")
     End Sub
 
     <Fact>
+    Sub SMA_Zaehler_ohne_Pakete_endet_beim_Stopp()
+        Using g As New Geraet("reg 3 30867 i32 -2147483648")
+            S.ModbusPort = g.ModbusPort : S.Datenquelle = 5
+            HoleSMAModbusDaten(S.InverterIP1, 3, 1)
+            StopModbus = True
+            Dim bis = Now.AddSeconds(10)
+            Do While BGW_SMAMulticast.IsBusy And Now < bis
+                Threading.Thread.Sleep(100)
+            Loop
+            Assert.False(BGW_SMAMulticast.IsBusy)
+        End Using
+    End Sub
+
+    <Fact>
     Sub Universal_Modbus_liest_Register_der_Vorlage()
         Using g As New Geraet("reg 1 32064 i32 5230
 reg 1 32080 i32 4100

@@ -334,6 +334,14 @@ Partial Module MDL_Hauptmodul
         Dim listenEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse("0.0.0.0"),
             9522)
         udClient.Client.Bind(listenEndPoint)
+        ' The meter sends to its multicast group. A host without a multicast route cannot join it,
+        ' but still gets datagrams sent to it directly.
+        Try
+            udClient.JoinMulticastGroup(System.Net.IPAddress.Parse("239.12.255.254"))
+        Catch ex As System.Net.Sockets.SocketException
+        End Try
+        ' The timeout lets a silent meter count as an attempt, so the loop also sees StopModbus.
+        udClient.Client.ReceiveTimeout = 5000
 
         Dim WertByte(4) As Byte
         Dim WertZahl As Double
@@ -342,7 +350,11 @@ Partial Module MDL_Hauptmodul
         SMA_MultiCast_Counter = 0
         Do Until StopModbus = True Or SMA_MultiCast_Counter >= 3
 
-            Dim Array() As Byte = udClient.Receive(Nothing)
+            Dim Array() As Byte = {}
+            Try
+                Array = udClient.Receive(Nothing)
+            Catch ex As System.Net.Sockets.SocketException
+            End Try
 
             If Array.Count > 599 Then
 
