@@ -51,9 +51,9 @@ Public Class FRM_Update
         AddHandler Client.DownloadFileCompleted, AddressOf Client_DownloadCompleted
 
         Try
-            Client.DownloadFileAsync(New Uri("http://www.updates.example/download/GARBENIX.uno_Setup.exe"), SourceDateiname)
+            Client.DownloadFileAsync(New Uri("https://www.updates.example/download/GARBENIX.uno_Setup.exe"), SourceDateiname)
         Catch ex As Exception
-            MsgBox("Download Error for 'http://www.updates.example/download/GARBENIX.uno_Setup.exe'." & vbNewLine & vbNewLine &
+            MsgBox("Download Error for 'https://www.updates.example/download/GARBENIX.uno_Setup.exe'." & vbNewLine & vbNewLine &
                    ex.Message)
         End Try
     End Sub
