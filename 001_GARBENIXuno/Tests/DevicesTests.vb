@@ -112,11 +112,7 @@ reg 3 30849 i32 253")
             S.ModbusPort = g.ModbusPort : S.Datenquelle = 5
             HoleSMAModbusDaten(S.InverterIP1, 3, 1)
             StopModbus = True
-            Dim bis = Now.AddSeconds(10)
-            Do While BGW_SMAMulticast.IsBusy And Now < bis
-                Threading.Thread.Sleep(100)
-            Loop
-            Assert.False(BGW_SMAMulticast.IsBusy)
+            WarteBis(Function() Not BGW_SMAMulticast.IsBusy)
         End Using
     End Sub
 
